@@ -1,0 +1,17 @@
+Imports System.ComponentModel
+Public Class frmTotalEnergy
+
+    Private Sub frmTotalEnergy_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        gTotalEnergyOpened = True
+        Dim myWidth As Integer = Screen.PrimaryScreen.WorkingArea.Width
+        Dim newHeight As Integer = Screen.PrimaryScreen.WorkingArea.Height
+    End Sub
+
+    Private Sub gTotalEnergy_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        gTotalEnergyOpened = False
+        ' The close is cancelled, so the same instance is kept. Only the opened flag records that
+        ' the form was closed.
+        e.Cancel = True
+    End Sub
+
+End Class
