@@ -192,7 +192,7 @@ Module Module1
 
 
 #Region "Module Procedures"
-    Public Sub SendCommand(ByVal Input As String, ByVal NProcess As Process)
+    Public Sub SendCommand(ByVal Input As String, Optional ByVal NProcess As Process = Nothing)
         FITINsw.WriteLine(Input)
         ' Flushing at once lets the solver read the line without waiting for the writer's buffer
         ' to fill.

@@ -336,7 +336,7 @@ getnext:
         End If
     End Sub
 
-    Private Sub tscGenCom_ContentPanel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tscGenCom.Load
+    Private Sub tscGenCom_ContentPanel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tscGenCom.ContentPanel.Load
     End Sub
 
     Private Structure RECT
