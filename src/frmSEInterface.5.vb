@@ -381,7 +381,7 @@ Partial Public Class frmSEInterface
             .RedirectStandardOutput = True
             .RedirectStandardError = True
             .RedirectStandardInput = True
-            .WorkingDirectory = bwdpath
+            .WorkingDirectory = fwdpath
             .WindowStyle = ProcessWindowStyle.Hidden
         End With
         gSEProcess.Start()
