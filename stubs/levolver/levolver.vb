@@ -4,7 +4,8 @@
 ' all the engine prints is appended to communication/out/<F>, and each "0" appended to
 ' communication/br/<F> interrupts the engine's running command (SIGINT).
 ' Arguments: -F=<session file> -X=<interrupt delay in ms, 0: br file not watched> -G=<graphics id>
-' (-G is only accepted: evolver-nox has no graphics window).
+' (-G is only accepted: evolver-nox has no graphics window). It ends when the engine ends, and the
+' engine ends when this program is killed (File -> Quit Evolver).
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports System.Threading
@@ -31,7 +32,10 @@ Module levolver
 
         Dim engine As New Process()
         With engine.StartInfo
-            .FileName = "evolver"
+            ' setpriv ends the engine with this program: after an interrupt evolver 2.70 no longer
+            ' ends at the end of its input.
+            .FileName = "setpriv"
+            .Arguments = "--pdeathsig KILL evolver"
             .UseShellExecute = False
             .RedirectStandardInput = True
             .RedirectStandardOutput = True

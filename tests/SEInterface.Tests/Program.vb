@@ -1,0 +1,159 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the program as a user does: frmSEInterface.Main, the program's own start, on a thread of
+''' its own, from the install folder (the tests' current folder). The tests reach its windows
+''' through Application.OpenForms and public Windows Forms members only.
+''' </summary>
+Public Module Program
+
+    Private MainWindow As Form
+    Private StartedAt As Date
+
+    Public Sub Start()
+        If MainWindow IsNot Nothing Then Return
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        ' A fresh install folder: no undo dumps, so StartSE loads fe/cube.fe.
+        If IO.Directory.Exists("communication/history") Then IO.Directory.Delete("communication/history", True)
+        StartedAt = Now.AddSeconds(-1)
+        Dim uiThread As New Thread(Sub()
+                                         Try
+                                             frmSEInterface.Main()
+                                         Catch ex As Exception
+                                             IO.File.WriteAllText("/tmp/uierr.txt", ex.ToString)
+                                         End Try
+                                     End Sub)
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        Dim deadline As Date = Now.AddSeconds(60)
+        While MainWindow Is Nothing And Now < deadline
+            Thread.Sleep(200)
+            MainWindow = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "frmSEInterface" AndAlso f.IsHandleCreated)
+        End While
+        WaitFor(Function() Output().Contains("Enter command:"))
+        ' Closing the main window at the end, as a user does, ends the engine with it.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() MainWindow.Invoke(Sub() MainWindow.Close())
+    End Sub
+
+    Public Function Run(Of T)(ByVal work As Func(Of T)) As T
+        Return CType(MainWindow.Invoke(work), T)
+    End Function
+
+    Public Sub Run(ByVal work As Action)
+        MainWindow.Invoke(work)
+    End Sub
+
+    ''' <summary>
+    ''' Starts a click without waiting for it, for clicks that open a dialog.
+    ''' </summary>
+    Public Sub Post(ByVal work As Action)
+        MainWindow.BeginInvoke(work)
+    End Sub
+
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 30) As Boolean
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        Do
+            If Run(condition) Then Return True
+            Thread.Sleep(100)
+        Loop While Now < deadline
+        Return False
+    End Function
+
+    Public Function Window(ByVal name As String) As Form
+        Return Run(Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Name = name Or f.Text = name))
+    End Function
+
+    Public Function Find(ByVal windowName As String, ByVal controlName As String) As Control
+        Return Run(Function() Window(windowName).Controls.Find(controlName, True).First())
+    End Function
+
+    Public Function Output() As String
+        Return Run(Function() Find("frmOutput", "txtOutput").Text)
+    End Function
+
+    ''' <summary>
+    ''' The session files of this run, oldest first; the last is the running engine's.
+    ''' </summary>
+    Public Function Sessions() As String()
+        Return IO.Directory.GetFiles("communication/in").Where(Function(f) IO.File.GetLastWriteTime(f) >= StartedAt).OrderBy(Function(f) f).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' What the running engine has printed so far, read from its out file.
+    ''' </summary>
+    Public Function EngineOutput() As String
+        Using reader As New IO.StreamReader(New IO.FileStream("communication/out/" & IO.Path.GetFileName(Sessions().Last()), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
+            Return reader.ReadToEnd()
+        End Using
+    End Function
+
+    Public Function OutputLines() As String()
+        Return Output().Split(ChrW(10)).Select(Function(l) l.Trim()).ToArray()
+    End Function
+
+    Public Sub ClickButton(ByVal windowName As String, ByVal buttonName As String)
+        Dim target As Control = Find(windowName, buttonName)
+        Post(Sub() CType(target, Button).PerformClick())
+    End Sub
+
+    ''' <summary>
+    ''' Raises a protected On... event method of a control, as the mouse or keyboard would.
+    ''' </summary>
+    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
+        Post(Sub() GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {args}))
+    End Sub
+
+    Public Sub ClickMenu(ParamArray path() As String)
+        Post(Sub()
+                 Dim items As Menu.MenuItemCollection = MainWindow.Menu.MenuItems
+                 Dim item As MenuItem = Nothing
+                 For Each text As String In path
+                     item = items.Cast(Of MenuItem).First(Function(m) m.Text.Replace("&", "") = text)
+                     items = item.MenuItems
+                 Next
+                 item.PerformClick()
+             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Types a command into the output window's input box and presses Enter.
+    ''' </summary>
+    Public Sub TypeCommand(ByVal command As String)
+        Dim box As Control = Find("frmOutput", "txtUserInput")
+        Run(Sub() box.Text = command)
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>
+    ''' Answers the dialog titled title: its text box gets value (when value is given), then the
+    ''' button named pressed is clicked.
+    ''' </summary>
+    Public Sub Answer(ByVal title As String, ByVal value As String, Optional ByVal pressed As String = "OK")
+        Assert.True(WaitFor(Function() Window(title) IsNot Nothing, 20), "no dialog " & title)
+        Run(Function()
+                Dim dialog As Form = Window(title)
+                If value IsNot Nothing Then AllControls(dialog).OfType(Of TextBox).First().Text = value
+                AllControls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = pressed).PerformClick()
+                Return True
+            End Function)
+        WaitFor(Function() Window(title) Is Nothing, 10)
+    End Sub
+
+    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>
+    ''' Waits until the engine has answered everything sent so far: a marker printed last shows up.
+    ''' </summary>
+    Public Function Settle(Optional ByVal seconds As Integer = 60) As Boolean
+        Static count As Integer
+        count += 1
+        Dim marker As String = (424200 + count).ToString
+        TypeCommand("print 424200+" & count)
+        Return WaitFor(Function() OutputLines().Contains(marker), seconds)
+    End Function
+
+End Module

@@ -1,0 +1,103 @@
+Imports System.IO
+
+Public Class StartAndEngineTests
+
+    Public Sub New()
+        Start()
+    End Sub
+
+    Private Function ListItems(ByVal windowName As String, ByVal listName As String) As String()
+        Return Run(Function() CType(Find(windowName, listName), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
+    End Function
+
+    <Fact>
+    Public Sub Start_CreatesSessionFilesLoadsCubeAndShowsVolumeAndParameters()
+        Assert.Contains("Enter command:", Output())
+        Dim session As String = Path.GetFileName(Sessions().First())
+        Assert.True(File.Exists("communication/out/" & session) And File.Exists("communication/br/" & session))
+        Assert.EndsWith("fe/cube.fe", File.ReadLines("communication/in/" & session).First())
+        Assert.True(WaitFor(Function() ListItems("frmParameters", "plist").Any(Function(r) r.Contains("cube_volume"))))
+        ' The first row is the body's target and actual volume, then the variables.
+        Assert.Matches("^\s*1\s+1\s+1\s", ListItems("frmParameters", "plist")(0))
+    End Sub
+
+    <Fact>
+    Public Sub TypedCommand_RunsIsRecordedRecalledAndRerun()
+        TypeCommand("print 6*7")
+        Assert.True(WaitFor(Function() OutputLines().Contains("42")))
+        Dim history As ListBox = CType(Find("frmOutput", "lstCommandHistory"), ListBox)
+        Assert.Contains("print 6*7", ListItems("frmOutput", "lstCommandHistory"))
+        Dim box As Control = Find("frmOutput", "txtUserInput")
+        ' The newest entry is the undo dump that follows the command.
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Up))
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Up))
+        Assert.True(WaitFor(Function() box.Text = "print 6*7"))
+        Run(Sub() box.Text = "")
+        Run(Sub() history.SelectedIndex = history.Items.IndexOf("print 6*7"))
+        Raise(history, "OnDoubleClick", EventArgs.Empty)
+        Assert.True(WaitFor(Function() OutputLines().Count(Function(l) l = "42") >= 2))
+    End Sub
+
+    <Fact>
+    Public Sub Energy_LinesUpdateTheTotalEnergyWindow()
+        Settle()
+        Dim before As Integer = Iterations()
+        TypeCommand("g 5")
+        Assert.True(WaitFor(Function() Iterations() = before + 5))
+        Dim last As String = OutputLines().Last(Function(l) l.Contains("energy:"))
+        Dim energy As Double = CDbl(last.Split(New String() {"energy:"}, StringSplitOptions.None)(1).Trim().Split(" "c)(0))
+        Assert.StartsWith("Total Energy: " & energy.ToString, ListItems("frmTotalEnergy", "total_energy_text")(0))
+        ClickMenu("Help", "About Total Energy")
+        Answer("", Nothing)
+    End Sub
+
+    Private Function Iterations() As Integer
+        Dim rows As String() = ListItems("frmTotalEnergy", "total_energy_text")
+        If rows.Length < 2 Then Return 0
+        Return CInt(rows(1).Split(":"c)(1).Trim().Split(" "c)(0))
+    End Function
+
+    <Fact>
+    Public Sub QuitThenRestart_EndsTheEngineAndStartsANewSession()
+        Dim engines As Integer = RunningEngines()
+        ClickMenu("File", "Quit Evolver")
+        Assert.True(WaitFor(Function() Output().Contains("terminated")))
+        Assert.True(WaitFor(Function() RunningEngines() = engines - 1, 20))
+        ClickMenu("File", "Restart Evolver")
+        Assert.True(WaitFor(Function() RunningEngines() = engines, 20))
+        Assert.True(WaitFor(Function() Output().Contains("Graphics command:")))
+        TypeCommand("load """ & Environment.CurrentDirectory.Replace("\", "/") & "/fe/cube.fe""")
+        TypeCommand("i")
+        Assert.True(WaitFor(Function() Output().Contains("Bodies: 1")))
+    End Sub
+
+    ''' <summary>
+    ''' The evolver processes alive (not zombies), from /proc.
+    ''' </summary>
+    Private Function RunningEngines() As Integer
+        Return Directory.GetDirectories("/proc").Count(Function(d)
+                                                            Try
+                                                                Dim stat As String = File.ReadAllText(d & "/stat")
+                                                                Return stat.Contains("(evolver) ") And Not stat.Contains("(evolver) Z")
+                                                            Catch ex As Exception
+                                                                Return False
+                                                            End Try
+                                                        End Function)
+    End Function
+
+    <Fact>
+    Public Sub Interrupt_StopsARunningCommand()
+        ' A refined cube keeps each iteration slow enough for the windows to follow.
+        TypeCommand("r 3")
+        Settle()
+        TypeCommand("g 100000")
+        Assert.True(WaitFor(Function() EngineOutput().Contains("99990.")))
+        ClickButton("frmSEInterface", "btnForceStop")
+        Assert.True(WaitFor(Function() Output().Contains("Command aborted due to user interrupt"), 60))
+        Assert.True(Settle())
+        Dim run As String = EngineOutput()
+        Assert.DoesNotContain(" 1. area", run.Substring(run.LastIndexOf("g 100000")))
+        TypeCommand("load """ & Environment.CurrentDirectory.Replace("\", "/") & "/fe/cube.fe""")
+    End Sub
+
+End Class
