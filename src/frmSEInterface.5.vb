@@ -241,6 +241,7 @@ Partial Public Class frmSEInterface
             SendCommand("chdir " & Chr(34) & fwdpath & "fe" & Chr(34), gSEProcess)
             SendCommand("read " & Chr(34) & fwdpath & "fe/gen_com_sup.cmd" & Chr(34), gSEProcess)
             SendCommand("read " & Chr(34) & fwdpath & "fe/gen_com.cmd" & Chr(34), gSEProcess)
+            SEInitialize()
             SendCommand("i", gSEProcess)
 
 
@@ -530,7 +531,7 @@ Partial Public Class frmSEInterface
 
 
             Me.Text = "Fluid Interface Tool [" & FEFile & "]"
-            Ind = FEFile.LastIndexOf("\"c)
+            Ind = FEFile.LastIndexOfAny("\/".ToCharArray)
             DirName = FEFile.Remove(Ind)
             ' This records the chosen file's folder so the next StartSE can set Last_fe_dir from
             ' it. For example, "C:\work\a.fe" stores "C:\work".
@@ -568,6 +569,7 @@ Partial Public Class frmSEInterface
                 If mnuautoload_gen_com.Checked Then
                     SendCommand("read " & Chr(34) & fwdpath & "fe/gen_com_sup.cmd" & Chr(34), gSEProcess)
                     SendCommand("read " & Chr(34) & fwdpath & "fe/gen_com.cmd" & Chr(34), gSEProcess)
+                    SEInitialize()
                 End If
 
                 SendCommand("quietload off", gSEProcess)

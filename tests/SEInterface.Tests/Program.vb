@@ -10,13 +10,17 @@ Public Module Program
 
     Private MainWindow As Form
     Private StartedAt As Date
+    ''' <summary>
+    ''' The parameter window's rows once the program has started.
+    ''' </summary>
+    Public StartParameters As String()
 
     Public Sub Start()
         If MainWindow IsNot Nothing Then Return
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         ' A fresh install folder: no undo dumps, so StartSE loads fe/cube.fe.
         If IO.Directory.Exists("communication/history") Then IO.Directory.Delete("communication/history", True)
-        StartedAt = Now.AddSeconds(-1)
+        StartedAt = Now
         Dim uiThread As New Thread(Sub()
                                          Try
                                              frmSEInterface.Main()
@@ -33,6 +37,8 @@ Public Module Program
             MainWindow = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "frmSEInterface" AndAlso f.IsHandleCreated)
         End While
         WaitFor(Function() Output().Contains("Enter command:"))
+        WaitFor(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Count > 1)
+        StartParameters = Run(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
         ' Closing the main window at the end, as a user does, ends the engine with it.
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() MainWindow.Invoke(Sub() MainWindow.Close())
     End Sub
@@ -77,7 +83,9 @@ Public Module Program
     ''' The session files of this run, oldest first; the last is the running engine's.
     ''' </summary>
     Public Function Sessions() As String()
-        Return IO.Directory.GetFiles("communication/in").Where(Function(f) IO.File.GetLastWriteTime(f) >= StartedAt).OrderBy(Function(f) f).ToArray()
+        ' The files are named by the time the session started.
+        Dim first As String = StartedAt.ToString("yyyy-MM-dd_HH-mm-ss")
+        Return IO.Directory.GetFiles("communication/in").Where(Function(f) String.CompareOrdinal(IO.Path.GetFileName(f), first) >= 0).OrderBy(Function(f) f).ToArray()
     End Function
 
     ''' <summary>
@@ -90,7 +98,7 @@ Public Module Program
     End Function
 
     Public Function OutputLines() As String()
-        Return Output().Split(ChrW(10)).Select(Function(l) l.Trim()).ToArray()
+        Return Output().TrimEnd().Split(ChrW(10)).Select(Function(l) l.Trim()).ToArray()
     End Function
 
     Public Sub ClickButton(ByVal windowName As String, ByVal buttonName As String)
@@ -131,14 +139,17 @@ Public Module Program
     ''' button named pressed is clicked.
     ''' </summary>
     Public Sub Answer(ByVal title As String, ByVal value As String, Optional ByVal pressed As String = "OK")
-        Assert.True(WaitFor(Function() Window(title) IsNot Nothing, 20), "no dialog " & title)
-        Run(Function()
-                Dim dialog As Form = Window(title)
-                If value IsNot Nothing Then AllControls(dialog).OfType(Of TextBox).First().Text = value
+        Dim dialog As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                dialog = Window(title)
+                                Return dialog IsNot Nothing AndAlso dialog.Visible
+                            End Function, 20), "no dialog " & title)
+        Run(Sub()
+                ' A text box, or the file name box of a file dialog.
+                If value IsNot Nothing Then AllControls(dialog).First(Function(c) TypeOf c Is TextBox OrElse (c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = value
                 AllControls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = pressed).PerformClick()
-                Return True
-            End Function)
-        WaitFor(Function() Window(title) Is Nothing, 10)
+            End Sub)
+        WaitFor(Function() Not Application.OpenForms.Cast(Of Form).Contains(dialog), 10)
     End Sub
 
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
@@ -146,14 +157,30 @@ Public Module Program
     End Function
 
     ''' <summary>
+    ''' File -> Load File with Autoload gen_com*.cmd checked: the surface with the program's
+    ''' commands (gen_com*.cmd and SEInitialize's).
+    ''' </summary>
+    Public Sub LoadWithCommands(ByVal dataFile As String)
+        ClickMenu("File", "Autoload gen_com*.cmd")
+        ClickMenu("File", "Load File (.fe, .dmp)...")
+        Answer("Load Data File", IO.Path.Combine(Environment.CurrentDirectory, dataFile), "Open")
+        ClickMenu("File", "Autoload gen_com*.cmd")
+        Assert.True(WaitFor(Function() EngineOutput().Contains("Datafile: " & IO.Path.Combine(Environment.CurrentDirectory, dataFile))))
+    End Sub
+
+    ''' <summary>
     ''' Waits until the engine has answered everything sent so far: a marker printed last shows up.
     ''' </summary>
     Public Function Settle(Optional ByVal seconds As Integer = 60) As Boolean
         Static count As Integer
-        count += 1
-        Dim marker As String = (424200 + count).ToString
-        TypeCommand("print 424200+" & count)
-        Return WaitFor(Function() OutputLines().Contains(marker), seconds)
+        ' A marker can be lost when the output window clears itself as it grows long: then another.
+        For attempt As Integer = 1 To 3
+            count += 1
+            Dim marker As String = (424200 + count).ToString
+            TypeCommand("print 424200+" & count)
+            If WaitFor(Function() OutputLines().Contains(marker), seconds \ 3) Then Return True
+        Next
+        Return False
     End Function
 
 End Module

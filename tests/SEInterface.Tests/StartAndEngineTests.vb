@@ -16,9 +16,9 @@ Public Class StartAndEngineTests
         Dim session As String = Path.GetFileName(Sessions().First())
         Assert.True(File.Exists("communication/out/" & session) And File.Exists("communication/br/" & session))
         Assert.EndsWith("fe/cube.fe", File.ReadLines("communication/in/" & session).First())
-        Assert.True(WaitFor(Function() ListItems("frmParameters", "plist").Any(Function(r) r.Contains("cube_volume"))))
         ' The first row is the body's target and actual volume, then the variables.
-        Assert.Matches("^\s*1\s+1\s+1\s", ListItems("frmParameters", "plist")(0))
+        Assert.Matches("^\s*1\s+1\s+1\s", StartParameters(0))
+        Assert.Contains(StartParameters, Function(r) r.Contains("cube_volume"))
     End Sub
 
     <Fact>
@@ -66,9 +66,8 @@ Public Class StartAndEngineTests
         ClickMenu("File", "Restart Evolver")
         Assert.True(WaitFor(Function() RunningEngines() = engines, 20))
         Assert.True(WaitFor(Function() Output().Contains("Graphics command:")))
-        TypeCommand("load """ & Environment.CurrentDirectory.Replace("\", "/") & "/fe/cube.fe""")
-        TypeCommand("i")
-        Assert.True(WaitFor(Function() Output().Contains("Bodies: 1")))
+        ' The new session has no surface until one is loaded.
+        LoadWithCommands("fe/cube.fe")
     End Sub
 
     ''' <summary>
