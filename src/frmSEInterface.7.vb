@@ -664,7 +664,7 @@ Partial Public Class frmSEInterface
     End Sub
 
     ' Send hessian command
-    Private Sub btnHessian_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHessian.Click
+    Private Sub btnHessian_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHessian.Click, mnuHessian.Click
         SendCommand("hessian", gSEProcess)
     End Sub
 

@@ -294,7 +294,7 @@ getnext:
                 End If
                 ' Lines that contain the dump command for the undo file, written with forward
                 ' slashes, are skipped.
-                Do While Not (r.EndOfStream)
+                Do While tmp IsNot Nothing
                     tmp2 = "dump """ & bwdpath & "communication\history\" & gTempUndoFile
                     If Not (tmp.Contains(tmp2.Replace("\", "/"))) Then
                         ProcessCommand(tmp)

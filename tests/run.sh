@@ -6,7 +6,7 @@ cd "$(dirname "$0")/.."
 dotnet build tests/SEInterface.Tests/SEInterface.Tests.vbproj -nologo -v q || exit 1
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 cd src/bin/Debug
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
+MONO_IOMAP=all timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" \
   mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" SEInterface.Tests.dll \
   -parallel none -noshadow -verbose > test-output.txt 2>&1
 status=$?

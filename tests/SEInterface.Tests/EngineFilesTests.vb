@@ -89,7 +89,7 @@ Public Class EngineFilesTests
         TypeCommand("bond_inc := 1")
         TypeCommand("bond_fin := 2")
         ClickButton("frmCommands", "btnBondSweep")
-        Answer("Bond # Sweep", Nothing, "Yes")
+        Acknowledge("Yes")
         Assert.True(WaitFor(Function() EngineLines().Any(Function(l) l.StartsWith("Bond = 2.000000")), 120))
         Assert.Equal("2", Printed("bond_value"))
     End Sub

@@ -40,7 +40,10 @@ Public Module Program
         WaitFor(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Count > 1)
         StartParameters = Run(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
         ' Closing the main window at the end, as a user does, ends the engine with it.
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() MainWindow.Invoke(Sub() MainWindow.Close())
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             MainWindow.BeginInvoke(Sub() MainWindow.Close())
+                                                             Thread.Sleep(1000)
+                                                         End Sub
     End Sub
 
     Public Function Run(Of T)(ByVal work As Func(Of T)) As T
@@ -151,6 +154,21 @@ Public Module Program
             End Sub)
         WaitFor(Function() Not Application.OpenForms.Cast(Of Form).Contains(dialog), 10)
     End Sub
+
+    ''' <summary>
+    ''' Presses a button of the message box that is showing; returns its text.
+    ''' </summary>
+    Public Function Acknowledge(Optional ByVal pressed As String = "OK") As String
+        Dim box As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                                Return box IsNot Nothing
+                            End Function, 20), "no message box")
+        Dim text As String = String.Join(" ", box.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(box))))
+        Run(Sub() AllControls(box).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = pressed).PerformClick())
+        WaitFor(Function() Not Application.OpenForms.Cast(Of Form).Contains(box), 10)
+        Return text
+    End Function
 
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))

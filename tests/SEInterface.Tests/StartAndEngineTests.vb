@@ -48,7 +48,7 @@ Public Class StartAndEngineTests
         Dim energy As Double = CDbl(last.Split(New String() {"energy:"}, StringSplitOptions.None)(1).Trim().Split(" "c)(0))
         Assert.StartsWith("Total Energy: " & energy.ToString, ListItems("frmTotalEnergy", "total_energy_text")(0))
         ClickMenu("Help", "About Total Energy")
-        Answer("", Nothing)
+        Assert.Contains("Estimated  Progress%", Acknowledge())
     End Sub
 
     Private Function Iterations() As Integer
