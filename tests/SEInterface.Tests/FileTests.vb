@@ -13,10 +13,6 @@ Public Class FileTests
         Directory.CreateDirectory(Folder)
     End Sub
 
-    Private Function Sent() As String
-        Return File.ReadAllText(Sessions().Last().Replace("\", "/"))
-    End Function
-
     <Fact>
     Public Sub LoadFile_ReadsParametersLoadsAndRefusesOtherTypes()
         Dim tank As String = Path.Combine(Environment.CurrentDirectory, "fe", "FullSquareCylinder.fe")

@@ -100,6 +100,28 @@ Public Module Program
         End Using
     End Function
 
+    ''' <summary>
+    ''' What the program has sent to the running engine so far.
+    ''' </summary>
+    Public Function Sent() As String
+        Return IO.File.ReadAllText(Sessions().Last())
+    End Function
+
+    ''' <summary>
+    ''' Waits until the program has sent the lines, in this order, after what it had sent before.
+    ''' </summary>
+    Public Function Sends(ByVal before As Integer, ParamArray lines() As String) As Boolean
+        Return WaitFor(Function()
+                           Dim rest As String() = Sent().Substring(before).Split(ChrW(10))
+                           Dim at As Integer = 0
+                           For Each line As String In lines
+                               at = Array.IndexOf(rest, line, at)
+                               If at < 0 Then Return False
+                           Next
+                           Return True
+                       End Function, 20)
+    End Function
+
     Public Function OutputLines() As String()
         Return Output().TrimEnd().Split(ChrW(10)).Select(Function(l) l.Trim()).ToArray()
     End Function
