@@ -137,7 +137,7 @@ Public Class CommandTests
         Answer("Fixed Facet Color", "4")
         ClickMenu("Tools", "Set Edge Color", "Single Edge")
         Answer("Edge Number", "1")
-        Answer(Nothing, "14")
+        Answer("Single Edge Color", "14")
         Assert.True(Sends(before, "set facet color 4 where fixed ", "set edge[ 1 ] color 14"))
         Assert.True(Settle())
     End Sub

@@ -54,6 +54,18 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub SetDirectory_ChangesTheEnginesFolder()
+        Dim before As Integer = Sent().Length
+        ClickMenu("File", "Set Directory...")
+        ' OK once the dialog has filled its folder tree
+        Assert.True(WaitFor(Function() Window("Browse For Folder") IsNot Nothing AndAlso AllControls(Window("Browse For Folder")).OfType(Of TreeView).Any(Function(t) t.Nodes.Count > 0)))
+        Answer("Browse For Folder", Nothing, "OK")
+        ' the folder the dialog shows: the install folder, or the last data file's
+        Assert.True(WaitFor(Function() Sent().Substring(before).Split(ChrW(10)).Any(Function(l) l.StartsWith("chdir """ & IO.Path.GetPathRoot(Environment.CurrentDirectory)))))
+        Assert.True(Settle())
+    End Sub
+
+    <Fact>
     Public Sub ReadCmdFile_ReadsItIntoTheEngine()
         File.WriteAllText(Path.Combine(Folder, "probe.cmd"), "probe_cmd := 17" & vbLf)
         ClickMenu("File", "Read .cmd File...")
@@ -126,9 +138,10 @@ Public Class FileTests
         Assert.Equal(Slot("undo_probe := 1"), Slot())
         Run(Sub() toolbar.Items("tsbRedo").PerformClick())
         Assert.Equal(Slot("undo_probe := 2"), Slot())
-        ' First: the surface as this session began
+        ' First: the session's first dump, the surface as it began
         Run(Sub() toolbar.Items("tsbFirst").PerformClick())
-        Assert.Equal(Slot(Sent().Split(ChrW(10))(0)), Slot())
+        Dim firstDump As String = Sent().Split(ChrW(10)).First(Function(l) l.StartsWith("dump "))
+        Assert.Equal(firstDump.Substring(firstDump.IndexOf("Temp_Dump_file")), Slot())
     End Sub
 
 End Class

@@ -11,9 +11,10 @@ Public Module Program
     Private MainWindow As Form
     Private StartedAt As Date
     ''' <summary>
-    ''' The parameter window's rows once the program has started.
+    ''' The parameter and output windows once the program has started.
     ''' </summary>
     Public StartParameters As String()
+    Public StartOutput As String
 
     Public Sub Start()
         If MainWindow IsNot Nothing Then Return
@@ -38,6 +39,7 @@ Public Module Program
         End While
         WaitFor(Function() Output().Contains("Enter command:"))
         WaitFor(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Count > 1)
+        StartOutput = Output()
         StartParameters = Run(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
         ' Closing the main window at the end, as a user does, ends the engine with it.
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()

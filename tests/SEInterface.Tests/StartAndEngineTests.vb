@@ -12,7 +12,7 @@ Public Class StartAndEngineTests
 
     <Fact>
     Public Sub Start_CreatesSessionFilesLoadsCubeAndShowsVolumeAndParameters()
-        Assert.Contains("Enter command:", Output())
+        Assert.Contains("Enter command:", StartOutput)
         Dim session As String = Path.GetFileName(Sessions().First())
         Assert.True(File.Exists("communication/out/" & session) And File.Exists("communication/br/" & session))
         Assert.EndsWith("fe/cube.fe", File.ReadLines("communication/in/" & session).First())
@@ -63,12 +63,37 @@ Public Class StartAndEngineTests
         ClickMenu("File", "Quit Evolver")
         Assert.True(WaitFor(Function() Output().Contains("terminated")))
         Assert.True(WaitFor(Function() RunningEngines() = engines - 1, 20))
+        ' The interrupt delay set now is the new engine's -X
+        ClickMenu("File", "Change Interrupt Delay")
+        Answer("Change Interrupt Delay", "0")
         ClickMenu("File", "Restart Evolver")
         Assert.True(WaitFor(Function() RunningEngines() = engines, 20))
         Assert.True(WaitFor(Function() Output().Contains("Graphics command:")))
+        Assert.Contains(" -X=0 ", StandInArguments())
+        ClickMenu("File", "Change Interrupt Delay")
+        Answer("Change Interrupt Delay", "1")
+        ClickMenu("File", "Quit Evolver")
+        Assert.True(WaitFor(Function() RunningEngines() = engines - 1, 20))
+        ClickMenu("File", "Restart Evolver")
+        Assert.True(WaitFor(Function() StandInArguments().Contains(" -X=1 ")))
         ' The new session has no surface until one is loaded.
         LoadWithCommands("fe/cube.fe")
     End Sub
+
+    ''' <summary>
+    ''' The command line of the stand-in running the newest session.
+    ''' </summary>
+    Private Function StandInArguments() As String
+        Dim session As String = Path.GetFileName(Sessions().Last())
+        For Each d As String In Directory.GetDirectories("/proc")
+            Try
+                Dim line As String = File.ReadAllText(d & "/cmdline").Replace(ChrW(0), " ")
+                If line.Contains("levolver.exe -F=" & session) Then Return line
+            Catch ex As Exception
+            End Try
+        Next
+        Return ""
+    End Function
 
     ''' <summary>
     ''' The evolver processes alive (not zombies), from /proc.
