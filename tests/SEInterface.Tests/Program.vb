@@ -176,7 +176,8 @@ Public Module Program
                 If value IsNot Nothing Then AllControls(dialog).First(Function(c) TypeOf c Is TextBox OrElse (c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = value
                 AllControls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = pressed).PerformClick()
             End Sub)
-        WaitFor(Function() Not Application.OpenForms.Cast(Of Form).Contains(dialog), 10)
+        ' A dialog closes a moment after its button is pressed; the next one may have its title.
+        WaitFor(Function() Not dialog.Visible OrElse Not Application.OpenForms.Cast(Of Form).Contains(dialog), 10)
     End Sub
 
     ''' <summary>
