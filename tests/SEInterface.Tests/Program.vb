@@ -178,6 +178,9 @@ Public Module Program
             End Sub)
         ' A dialog closes a moment after its button is pressed; the next one may have its title.
         WaitFor(Function() Not dialog.Visible OrElse Not Application.OpenForms.Cast(Of Form).Contains(dialog), 10)
+        ' InputBox waits for its answer in a loop of its own that runs the queued clicks and keys
+        ' too: nothing is queued until the program has gone on from the dialog.
+        Thread.Sleep(500)
     End Sub
 
     ''' <summary>
