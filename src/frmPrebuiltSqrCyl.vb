@@ -86,6 +86,8 @@ Public Class frmPrebuiltSqrCyl
             Total_Energy_Reset()
         End If
 
+        ' The load cleared the commands that SEInitialize defines, as after the other loads.
+        frmSEInterface.SEInitialize()
 
         Me.Close()
 

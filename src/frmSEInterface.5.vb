@@ -657,7 +657,7 @@ Partial Public Class frmSEInterface
         sr.Close()
     End Sub
 
-    Private Sub SEInitialize()
+    Friend Sub SEInitialize()
         ' This sets error to 10^(-6 + floor(log10|total_energy|)), six decades below the energy's
         ' magnitude. For example, energy 2500 gives floor(3.39) = 3, so error is 1e-3.
         SendCommand("set_error := {error_ori := pow(10, (-6 + floor(log(abs(total_energy))/log(10)))); error := error_ori} ", gSEProcess)

@@ -46,6 +46,11 @@ Public Class EngineFilesTests
         Assert.Equal("0.8", Printed("body[1].target"))
         Assert.Equal(0.8, CDbl(Printed("body[1].volume")), 1)
         Assert.Equal("0", Printed("topo_change_1_test_ind"))
+        TypeCommand("error := 1")
+        ClickButton("frmCommands", "btnSetError")
+        Answer("Computation Error", "1")
+        Dim energy As Double = CDbl(Printed("total_energy"))
+        Assert.Equal(Math.Pow(10, -6 + Math.Floor(Math.Log10(Math.Abs(energy)))), CDbl(Printed("error")), 12)
     End Sub
 
     <Fact>
