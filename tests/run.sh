@@ -8,12 +8,17 @@ cd "$(dirname "$0")/.."
 dotnet build tests/SEInterface.Tests/SEInterface.Tests.vbproj -nologo -v q || exit 1
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 cd src/bin/Debug
+here=$(pwd -P)
 for attempt in 1 2; do
+  before=" $(pgrep -f 'levolver\.exe' | tr '\n' ' ')"
   MONO_IOMAP=all timeout -k 10 900 xvfb-run -a -s "-screen 0 1280x1024x24" \
     mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" SEInterface.Tests.dll \
     -parallel none -noshadow -verbose > test-output.txt 2>&1
   status=$?
-  pkill -f 'levolver.exe -F=' 2> /dev/null
+  # The engine stand-ins that this run started and left (in this folder, not there before it).
+  for pid in $(pgrep -f 'levolver\.exe'); do
+    [[ $before != *" $pid "* && $(readlink "/proc/$pid/cwd") == "$here" ]] && kill "$pid" 2> /dev/null
+  done
   grep -Eq 'Total: [0-9]+, Errors' test-output.txt && break
   echo "test run $attempt ended without a summary (exit $status):"
   grep -E 'Native Crash|Got a SIG|double free' test-output.txt | head -n 3

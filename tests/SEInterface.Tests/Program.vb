@@ -88,9 +88,10 @@ Public Module Program
     ''' The session files of this run, oldest first; the last is the running engine's.
     ''' </summary>
     Public Function Sessions() As String()
-        ' The files are named by the time the session started.
+        ' The files are named by the time the session started; other names (a stand-in started by
+        ' hand) are not the program's.
         Dim first As String = StartedAt.ToString("yyyy-MM-dd_HH-mm-ss")
-        Return IO.Directory.GetFiles("communication/in").Where(Function(f) String.CompareOrdinal(IO.Path.GetFileName(f), first) >= 0).OrderBy(Function(f) f).ToArray()
+        Return IO.Directory.GetFiles("communication/in").Where(Function(f) IO.Path.GetFileName(f) Like "####-##-##_##-##-##.txt" AndAlso String.CompareOrdinal(IO.Path.GetFileName(f), first) >= 0).OrderBy(Function(f) f).ToArray()
     End Function
 
     ''' <summary>
