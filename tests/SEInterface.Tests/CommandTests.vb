@@ -77,7 +77,7 @@ Public Class CommandTests
     Public Sub Histogram_ShowsBothHistograms()
         ClickButton("frmSEInterface", "btnHistogram")
         Assert.True(WaitFor(Function() Window("Histogram") IsNot Nothing AndAlso Run(Function() Window("Histogram").Visible)))
-        Dim rows As String() = Run(Function() CType(Find("Histogram", "ListBox1"), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
+        Dim rows As String() = ListItems("Histogram", "ListBox1")
         Assert.Equal("histogram(edge where not fixed, length)", rows(0))
         Assert.Contains("histogram(facet where not fixed, area)", rows)
     End Sub
@@ -235,7 +235,7 @@ Public Class CommandTests
         Assert.True(WaitFor(Function() Window("DataBase") IsNot Nothing))
         Run(Sub() Find("DataBase", "tbRootPath").Text = IO.Path.Combine(Environment.CurrentDirectory, "fe"))
         Dim list As ListBox = CType(Find("DataBase", "lstFiles"), ListBox)
-        Dim names As String() = Run(Function() list.Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
+        Dim names As String() = ListItems("DataBase", "lstFiles")
         Assert.Contains("cube.fe", names)
         Assert.Contains("FullSquareCylinder.fe", names)
         Assert.DoesNotContain("gen_com.cmd", names)

@@ -175,7 +175,7 @@ Public Class EngineFilesTests
     Public Sub GeomPrint_ShowsInTheScriptOutputWindow()
         ClickButton("frmCommands", "btngeomprint")
         Assert.True(WaitFor(Function() Window("Script Output") IsNot Nothing AndAlso Run(Function() Window("Script Output").Visible)))
-        Dim rows As String() = Run(Function() CType(Find("Script Output", "ListBox1"), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
+        Dim rows As String() = ListItems("Script Output", "ListBox1")
         Assert.StartsWith("dx:", rows(0))
         Assert.StartsWith("lambda:", rows(1))
     End Sub

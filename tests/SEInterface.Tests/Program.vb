@@ -40,7 +40,7 @@ Public Module Program
         WaitFor(Function() Output().Contains("Enter command:"))
         WaitFor(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Count > 1)
         StartOutput = Output()
-        StartParameters = Run(Function() CType(Find("frmParameters", "plist"), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
+        StartParameters = ListItems("frmParameters", "plist")
         ' Closing the main window at the end, as a user does, ends the engine with it.
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
                                                              MainWindow.BeginInvoke(Sub() MainWindow.Close())
@@ -78,6 +78,13 @@ Public Module Program
 
     Public Function Find(ByVal windowName As String, ByVal controlName As String) As Control
         Return Run(Function() Window(windowName).Controls.Find(controlName, True).First())
+    End Function
+
+    ''' <summary>
+    ''' The rows of a window's list box, as text.
+    ''' </summary>
+    Public Function ListItems(ByVal windowName As String, ByVal listName As String) As String()
+        Return Run(Function() CType(Find(windowName, listName), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
     End Function
 
     Public Function Output() As String

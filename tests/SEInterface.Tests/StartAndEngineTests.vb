@@ -6,10 +6,6 @@ Public Class StartAndEngineTests
         Start()
     End Sub
 
-    Private Function ListItems(ByVal windowName As String, ByVal listName As String) As String()
-        Return Run(Function() CType(Find(windowName, listName), ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray())
-    End Function
-
     <Fact>
     Public Sub Start_CreatesSessionFilesLoadsCubeAndShowsVolumeAndParameters()
         Assert.Contains("Enter command:", StartOutput)
