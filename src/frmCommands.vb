@@ -10,9 +10,10 @@ Public Class frmCommands
     Private Sub gComFormmands_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         'sets the boolean value for frmCommands Open to false (is closed)
         gComFormOpened = False
-        ' Cancelling stops the form from being closed and disposed, while the flag is still set to
-        ' False.
+        ' Cancelling stops the form from being closed and disposed; it is hidden instead, so it can
+        ' be shown again.
         e.Cancel = True
+        Me.Hide()
     End Sub
 
     Private Sub frmCommands_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter
@@ -51,6 +52,7 @@ Public Class frmCommands
             ' through to the process.
             If IsNumeric(cmd) = False Then
                 ShowMessage("Please enter a real number!")
+                frmGDirection.Hide()
                 Exit Sub
             End If
             cmdTxt = "phi :=" & cmd

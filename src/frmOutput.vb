@@ -53,9 +53,9 @@ Public Class frmOutput
     End Sub
 
     ''' <summary>
-    ''' Cancelling the close keeps this form alive so it can be shown again; the output text is kept
-    ''' in gOutputContent and put back on the next Load. An empty box leaves the earlier saved
-    ''' content as it was.
+    ''' Cancelling the close and hiding keep this form alive so it can be shown again; the output
+    ''' text is kept in gOutputContent and put back on the next Load. An empty box leaves the
+    ''' earlier saved content as it was.
     ''' </summary>
     Private Sub frmOutput_Closing(ByVal sender As Object, _
                                     ByVal e As CancelEventArgs) Handles MyBase.Closing
@@ -65,6 +65,7 @@ Public Class frmOutput
         gOutputFormOpened = False
         ' Without this the form would be disposed on close.
         e.Cancel = True
+        Me.Hide()
     End Sub
     Private Sub txtUserInput_KeyDown(ByVal sender As Object, _
                                  ByVal e As System.Windows.Forms.KeyEventArgs) _

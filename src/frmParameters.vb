@@ -1,11 +1,12 @@
 Public Class frmParameters
 
     ''' <summary>
-    ''' Cancelling the close keeps this instance alive for later Show calls.
+    ''' Cancelling the close and hiding keep this instance alive for later Show calls.
     ''' </summary>
     Private Sub frmParameters_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         gfrmParametersOpened = False
         e.Cancel = True
+        Me.Hide()
     End Sub
 
     Private Sub frmParameters_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated

@@ -11,12 +11,12 @@ Public Class frmProperties
         SendCommand("printf ""\tBond number = %f\n"",bond", gSEProcess)
         SendCommand("printf ""\n""", gSEProcess)
 
-        ' An empty field keeps the last value of that variable; non-numeric text throws from
-        ' Convert.ToSingle.
-        If Me.tbDensity.TextLength <> 0 Then rho = Convert.ToSingle(tbDensity.Text)
-        If Me.tbSurfaceTension.TextLength <> 0 Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
-        If Me.tbLength.TextLength <> 0 Then length = Convert.ToSingle(tbLength.Text)
-        If Me.tbGravity.TextLength <> 0 Then glevel = Convert.ToSingle(tbGravity.Text)
+        ' An empty or non-numeric field, such as a lone minus sign, keeps the last value of that
+        ' variable.
+        If IsNumeric(Me.tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
+        If IsNumeric(Me.tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
+        If IsNumeric(Me.tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)
+        If IsNumeric(Me.tbGravity.Text) Then glevel = Convert.ToSingle(tbGravity.Text)
         ' Bond = rho * g * L^2 / sigma, e.g. 1000 * 9.81 * 0.01 * 0.01 / 0.072 = 13.625. A zero
         ' sigma does not throw; Single division gives Infinity or NaN.
         bondComp = rho * glevel * length * length / sigma
@@ -24,10 +24,10 @@ Public Class frmProperties
     End Sub
 
     Private Sub tbDensity_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbDensity.TextChanged
-        If Me.tbDensity.TextLength <> 0 Then rho = Convert.ToSingle(tbDensity.Text)
-        If Me.tbSurfaceTension.TextLength <> 0 Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
-        If Me.tbLength.TextLength <> 0 Then length = Convert.ToSingle(tbLength.Text)
-        If Me.tbGravity.TextLength <> 0 Then glevel = Convert.ToSingle(tbGravity.Text)
+        If IsNumeric(Me.tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
+        If IsNumeric(Me.tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
+        If IsNumeric(Me.tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)
+        If IsNumeric(Me.tbGravity.Text) Then glevel = Convert.ToSingle(tbGravity.Text)
 
         bondComp = rho * glevel * length * length / sigma
         Me.tbBond.Refresh()
@@ -35,10 +35,10 @@ Public Class frmProperties
     End Sub
 
     Private Sub tbSurfaceTension_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSurfaceTension.TextChanged
-        If tbDensity.TextLength <> 0 Then rho = Convert.ToSingle(tbDensity.Text)
-        If tbSurfaceTension.TextLength <> 0 Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
-        If tbLength.TextLength <> 0 Then length = Convert.ToSingle(tbLength.Text)
-        If tbGravity.TextLength <> 0 Then glevel = Convert.ToSingle(tbGravity.Text)
+        If IsNumeric(tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
+        If IsNumeric(tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
+        If IsNumeric(tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)
+        If IsNumeric(tbGravity.Text) Then glevel = Convert.ToSingle(tbGravity.Text)
 
         bondComp = rho * glevel * length * length / sigma
         tbBond.Refresh()
@@ -50,10 +50,10 @@ Public Class frmProperties
     ''' the field.
     ''' </summary>
     Private Sub tbLength_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbLength.Leave
-        If tbDensity.TextLength <> 0 Then rho = Convert.ToSingle(tbDensity.Text)
-        If tbSurfaceTension.TextLength <> 0 Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
-        If tbLength.TextLength <> 0 Then length = Convert.ToSingle(tbLength.Text)
-        If tbGravity.TextLength <> 0 Then glevel = Convert.ToSingle(tbGravity.Text)
+        If IsNumeric(tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
+        If IsNumeric(tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
+        If IsNumeric(tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)
+        If IsNumeric(tbGravity.Text) Then glevel = Convert.ToSingle(tbGravity.Text)
 
         bondComp = rho * glevel * length * length / sigma
         tbBond.Refresh()
@@ -64,10 +64,10 @@ Public Class frmProperties
     ''' Bound to Leave, so a new gravity only reaches the Bond box once focus leaves the field.
     ''' </summary>
     Private Sub tbGravity_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbGravity.Leave
-        If tbDensity.TextLength <> 0 Then rho = Convert.ToSingle(tbDensity.Text)
-        If tbSurfaceTension.TextLength <> 0 Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
-        If tbLength.TextLength <> 0 Then length = Convert.ToSingle(tbLength.Text)
-        If tbGravity.TextLength <> 0 Then glevel = Convert.ToSingle(tbGravity.Text)
+        If IsNumeric(tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
+        If IsNumeric(tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
+        If IsNumeric(tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)
+        If IsNumeric(tbGravity.Text) Then glevel = Convert.ToSingle(tbGravity.Text)
 
         bondComp = rho * glevel * length * length / sigma
         tbBond.Refresh()
@@ -75,10 +75,10 @@ Public Class frmProperties
     End Sub
 
     Private Sub btnComputeBond_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnComputeBond.Click
-        If tbDensity.TextLength <> 0 Then rho = Convert.ToSingle(tbDensity.Text)
-        If tbSurfaceTension.TextLength <> 0 Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
-        If tbLength.TextLength <> 0 Then length = Convert.ToSingle(tbLength.Text)
-        If tbGravity.TextLength <> 0 Then glevel = Convert.ToSingle(tbGravity.Text)
+        If IsNumeric(tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
+        If IsNumeric(tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
+        If IsNumeric(tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)
+        If IsNumeric(tbGravity.Text) Then glevel = Convert.ToSingle(tbGravity.Text)
 
         bondComp = rho * glevel * length * length / sigma
         tbBond.Text = bondComp.ToString

@@ -12,10 +12,6 @@ Partial Public Class frmSEInterface
     End Sub
 
     Private Sub SEInteface_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The reader threads started in StartgOutputThread append to gOutForm.txtOutput directly
-        ' from a worker thread, and this switch stops Windows Forms from raising on those calls.
-        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
-
         Try
             bwdpath = Environment.CurrentDirectory
             fbdDir.SelectedPath = bwdpath
@@ -387,7 +383,7 @@ Partial Public Class frmSEInterface
         End With
         gSEProcess.Start()
 
-        gSEProcess.PriorityClass.Equals(ProcessPriorityClass.Idle)
+        gSEProcess.PriorityClass = ProcessPriorityClass.Idle
     End Sub
 
     Private Sub StartgOutputThread()
@@ -410,7 +406,12 @@ Partial Public Class frmSEInterface
     Public Sub SetDisplayText(ByVal aTextBox As System.Windows.Forms.TextBox, ByVal newText As String)
         ' When appending would pass MaxLength, only the last 1000 characters are kept. With
         ' MaxLength 32767, a 32000-character box plus a 1000-character chunk drops to 1000
-        ' characters and then grows to 2000.
+        ' characters and then grows to 2000. Called from a reader thread, the text is handed to
+        ' the box's own thread.
+        If aTextBox.InvokeRequired Then
+            aTextBox.Invoke(New Action(Of TextBox, String)(AddressOf SetDisplayText), aTextBox, newText)
+            Return
+        End If
         If aTextBox.Text.Length + newText.Length > aTextBox.MaxLength Then
             aTextBox.Text = Microsoft.VisualBasic.Right(aTextBox.Text, 1000)
         End If
@@ -429,18 +430,22 @@ Partial Public Class frmSEInterface
             sb.Append(ChrW(ChAsInt))
             ChAsInt = sr.Read()
             If sr.Peek() = -1 Then
-                sb.Append(ChrW(ChAsInt))
+                If ChAsInt <> -1 Then sb.Append(ChrW(ChAsInt))
                 SetDisplayText(gOutForm.txtOutput, sb.ToString)
 
                 ' While a refine is pending in command mode, a chunk that is only a number is
-                ' taken as the current lr. The user may edit it before refining. gRefined is
-                ' cleared after the first flushed chunk, numeric or not.
+                ' taken as the current lr. The user may edit it before refining, and the value
+                ' then set is sent as lr. gRefined is cleared after the first flushed chunk,
+                ' numeric or not. The prompt and the commands run on the window's thread.
                 If gRefined And gCommandMode Then
                     If IsNumeric(sb.ToString.Trim) Then
                         LrValue = sb.ToString.Trim()
-                        LrValue = InputBox("lr :=", "Threshhold of Edge Length for Refinement", LrValue)
+                        LrValue = CStr(Invoke(New Func(Of String)(Function() InputBox("lr :=", "Threshhold of Edge Length for Refinement", LrValue))))
                         If LrValue <> "" And IsNumeric(LrValue) Then
-                            ProcessCommand("refine edge where not fixed and length > lr")
+                            Invoke(New Action(Sub()
+                                                  SendCommand("lr:=" & LrValue, gSEProcess)
+                                                  ProcessCommand("refine edge where not fixed and length > lr")
+                                              End Sub))
                         End If
                     End If
                     gRefined = False
@@ -455,12 +460,12 @@ Partial Public Class frmSEInterface
         gHasOutPutError = False
         Dim outputStr As String = gSEProcess.StandardOutput.ReadLine
         Try
-            While Not outputStr.Length < 0
-                If Not outputStr.Length = 0 Then gOutForm.txtOutput.AppendText(outputStr & vbCrLf)
+            While outputStr IsNot Nothing
+                If Not outputStr.Length = 0 Then SetDisplayText(gOutForm.txtOutput, outputStr & vbCrLf)
                 outputStr = gSEProcess.StandardOutput.ReadLine
             End While
         Catch ex As Exception
-            gOutForm.txtOutput.AppendText(ex.ToString() & vbCrLf)
+            SetDisplayText(gOutForm.txtOutput, ex.ToString() & vbCrLf)
         End Try
     End Sub
 
@@ -474,15 +479,15 @@ Partial Public Class frmSEInterface
             errorStr.Append(ChrW(CountInt))
             CountInt = ErrorReader.Read()
             If ErrorReader.Peek() = -1 Then
-                errorStr.Append(ChrW(CountInt))
-                gOutForm.txtOutput.AppendText(errorStr.ToString)
+                If CountInt <> -1 Then errorStr.Append(ChrW(CountInt))
+                SetDisplayText(gOutForm.txtOutput, errorStr.ToString)
                 errorStr = New StringBuilder("")
                 CountInt = ErrorReader.Read()
             End If
         End While
     End Sub
 
-    Private Sub OpenForm(ByVal aForm As Form, ByVal Opened As Boolean)
+    Private Sub OpenForm(ByVal aForm As Form, ByRef Opened As Boolean)
         aForm.Show()
         Opened = True
     End Sub
@@ -637,7 +642,8 @@ Partial Public Class frmSEInterface
         sr = File.OpenText(FN)
         While sr.Peek() <> -1
             ParStr = sr.ReadLine()
-            If ParStr.ToUpper.StartsWith("PARAMETER") Then
+            ' A PARAMETER line with no "=" after its name is not read.
+            If ParStr.ToUpper.StartsWith("PARAMETER") And ParStr.IndexOf("=") >= 10 Then
                 ParStr = ParStr.Remove(0, 10)
                 ParStr = ParStr.Trim()
                 index = ParStr.IndexOf("=")

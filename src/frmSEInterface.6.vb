@@ -461,7 +461,7 @@ Partial Public Class frmSEInterface
         "              10(LightGreen) 11(LightCyan) 12(LightRed) " +
         "          13(LightMagenta) 14(Yellow) 15(White)", "Facet Color", "4")
 
-        If Not (IsNumeric(strFFacetCol)) Then
+        If Not (IsNumeric(strFFacetCol) And IsNumeric(strFConstraintNum)) Then
             MessageBox.Show("Please enter an integer!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
 
@@ -499,7 +499,7 @@ Partial Public Class frmSEInterface
         "              10(LightGreen) 11(LightCyan) 12(LightRed) " +
         "          13(LightMagenta) 14(Yellow) 15(White)", "Single Facet Color", "4")
 
-        If Not (IsNumeric(strFFacetCol)) Then
+        If Not (IsNumeric(strFFacetCol) And IsNumeric(strFacetNum)) Then
             MessageBox.Show("Please enter an integer!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
 
@@ -560,7 +560,7 @@ Partial Public Class frmSEInterface
         "              10(LightGreen) 11(LightCyan) 12(LightRed) " +
         "          13(LightMagenta) 14(Yellow) 15(White)", "Edge Color", "4")
 
-        If Not (IsNumeric(strFEdgeCol)) Then
+        If Not (IsNumeric(strFEdgeCol) And IsNumeric(strEConstraintNum)) Then
             MessageBox.Show("Please enter an integer!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
 
@@ -597,7 +597,7 @@ Partial Public Class frmSEInterface
             "              10(LightGreen) 11(LightCyan) 12(LightRed) " +
             "          13(LightMagenta) 14(Yellow) 15(White)", "Single Edge Color", "4")
 
-        If Not (IsNumeric(strFEdgeCol)) Then
+        If Not (IsNumeric(strFEdgeCol) And IsNumeric(strEdgeNum)) Then
             MessageBox.Show("Please enter an integer!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
 
@@ -867,6 +867,8 @@ Partial Public Class frmSEInterface
             ' and \t, so Windows separators are turned into forward slashes. A path like
             ' C:\temp\new.txt would otherwise contain \t and \n sequences.
             strFilePath = strFilePath.Replace("\", "/")
+        Else
+            Exit Sub
         End If
 
         ' The default answer "0" exports every vertex.
@@ -905,6 +907,8 @@ Partial Public Class frmSEInterface
         If Not dlgSaveFileVEF.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then
             strFilePath = dlgSaveFileVEF.FileName
             strFilePath = strFilePath.Replace("\", "/")
+        Else
+            Exit Sub
         End If
 
         strEdge_Idx = InputBox("Edge type = ? 0 for all, 1 for not fixed, 2 for fixed", "Type of edge exported", "0")

@@ -21,6 +21,8 @@ Partial Public Class frmSEInterface
             ' The solver treats backslash as an escape inside quoted strings, as the \t and \n in
             ' the printf commands show, so file paths are sent with forward slashes.
             ReturnedFileVEF = ReturnedFileVEF.Replace("\", "/")
+        Else
+            Exit Sub
         End If
         FacetResponse = InputBox("Facet type = ? 0 for all, 1 for not fixed, 2 for fixed", "Type of facet exported", "0")
         ' Any answer other than 0, 1 or 2, including a cancelled prompt, sends nothing.
@@ -198,6 +200,11 @@ Partial Public Class frmSEInterface
                 SendCommand("i", gSEProcess)
             Else
                 MessageBox.Show("Error: cannot open dump file " & tempdmpfile)
+                ' As in undo, the step is reversed and the index stays where it was.
+                gDmpFileInd = gDmpFileInd - 1
+                If gDmpFileInd < 0 Then
+                    gDmpFileInd = 500
+                End If
             End If
         End If
     End Sub
@@ -773,9 +780,9 @@ Partial Public Class frmSEInterface
         FP = FN.Split("\".ToCharArray)
         FN = FP(FP.GetUpperBound(0))
         FP = FN.Split(".".ToCharArray)
-        ' The text between the first and second dot of the file name is the extension tested,
-        ' ignoring case; "C:\data\shape.EPS" gives "eps" and passes.
-        If FP(1).ToLower <> "ps" And FP(1).ToLower <> "eps" Then
+        ' The text after the last dot of the file name is the extension tested, ignoring case;
+        ' "C:\data\shape.v2.EPS" gives "eps" and passes, a name with no dot does not.
+        If FP(FP.GetUpperBound(0)).ToLower <> "ps" And FP(FP.GetUpperBound(0)).ToLower <> "eps" Then
             ShowMessage("Invalid PS file")
             Return False
         Else
@@ -793,7 +800,7 @@ Partial Public Class frmSEInterface
             If tmpline.StartsWith("(0) ACADLayer") Then
                 ' The first 47 characters of the marker line are dropped, and the text that
                 ' remains decides whether the layer is a fixed drawing.
-                tmpline = tmpline.Remove(0, 47)
+                tmpline = tmpline.Remove(0, Math.Min(47, tmpline.Length))
                 If tmpline.StartsWith("gs") Then
                     FixedDraw = True
                     tmpline = psFile.ReadLine
@@ -805,13 +812,13 @@ Partial Public Class frmSEInterface
                 End If
                 sPoints = tmpline
                 tmpline = psFile.ReadLine
-                ' Coordinate lines are joined with spaces up to the "showpage" line. Only the
-                ' first marker line in the file is read.
-                While Not tmpline.StartsWith("showpage")
+                ' Coordinate lines are joined with spaces up to the "showpage" line or the end of
+                ' the file. Only the first marker line in the file is read.
+                While tmpline IsNot Nothing AndAlso Not tmpline.StartsWith("showpage")
                     sPoints &= " " & tmpline
                     tmpline = psFile.ReadLine
                 End While
-                sPoints.Trim()
+                sPoints = sPoints.Trim()
                 Exit Do
             End If
         Loop

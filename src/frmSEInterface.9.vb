@@ -97,12 +97,12 @@ readloop:
                 'look for energy level in output message, and if found write it to the form.
                 old_total_energy = total_energy
 
-                ' The offset of 8 skips "energy:" and the character after it.
-                energy_text = tmp.Substring(tmp.IndexOf("energy:") + 8)
+                ' The offset of 7 skips "energy:"; a line that ends there gives an empty text.
+                energy_text = tmp.Substring(tmp.IndexOf("energy:") + 7)
 
                 ' Drop leading characters until a minus sign or digit, then cut at the first
                 ' space. For example, " 12.5 units" becomes "12.5".
-                Do While energy_text.Length > 0 And (Not (energy_text.Chars(0) = "-"c) And Not (energy_text.Chars(0) <= "9"c And energy_text.Chars(0) >= "0"))
+                Do While energy_text.Length > 0 AndAlso (Not (energy_text.Chars(0) = "-"c) And Not (energy_text.Chars(0) <= "9"c And energy_text.Chars(0) >= "0"))
                     energy_text = energy_text.Substring(1)
                 Loop
                 If energy_text.Contains(" ") Then

@@ -190,7 +190,7 @@ Partial Public Class frmSEInterface
     ''' Returns the id of the thread that created the window. The process id is written through the
     ''' second argument.
     ''' </summary>
-    Declare Function GetWindowThreadProcessId Lib "user32" (ByVal hwnd As Long, ByVal lpdwProcessId As Long) As Long
+    Declare Function GetWindowThreadProcessId Lib "user32" (ByVal hwnd As Long, ByRef lpdwProcessId As Long) As Long
     ''' <summary>
     ''' Returns zero when no window matches. Passing Nothing for either argument matches any class
     ''' or any title.

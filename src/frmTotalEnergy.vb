@@ -9,9 +9,10 @@ Public Class frmTotalEnergy
 
     Private Sub gTotalEnergy_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         gTotalEnergyOpened = False
-        ' The close is cancelled, so the same instance is kept. Only the opened flag records that
-        ' the form was closed.
+        ' The close is cancelled and the form hidden, so the same instance is kept to be shown
+        ' again.
         e.Cancel = True
+        Me.Hide()
     End Sub
 
 End Class

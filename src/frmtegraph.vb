@@ -39,7 +39,9 @@ Public Class frmtegraph
             End If
         Next
 
-        ' Values are scaled to 0-399 and then flipped, so larger energies are drawn higher.
+        ' Values are scaled to 0-399 and then flipped, so larger energies are drawn higher. Equal
+        ' values are drawn as a flat line at the bottom.
+        If tearray_max_value = tearray_min_value Then tearray_max_value += 1
         yc = CInt(399.0 * (tearray(0) - tearray_min_value) / (tearray_max_value - tearray_min_value))
         If yc < 0 Then
             yc = 0

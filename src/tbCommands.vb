@@ -22,10 +22,11 @@ Public Class tbCommands
 
     Private Sub gComTB_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        ' Closing is always cancelled, so the form instance and its button state stay alive; only
-        ' the opened flag is cleared.
+        ' Closing is always cancelled and the form hidden, so the form instance and its button
+        ' state stay alive.
         gComTBOpened = False ' causes it to not be selected in the Windows menu
         e.Cancel = True
+        Me.Hide()
 
     End Sub
 

@@ -154,6 +154,10 @@ Public Class CommandTests
                 Find("Properties", "tbSurfaceTension").Text = "0.05"
             End Sub)
         Assert.Equal("20", Run(Function() Find("Properties", "tbBond").Text))
+        ' A lone minus sign, as typed on the way to a negative value, keeps the last density.
+        Run(Sub() Find("Properties", "tbDensity").Text = "-")
+        Assert.Equal("20", Run(Function() Find("Properties", "tbBond").Text))
+        Run(Sub() Find("Properties", "tbDensity").Text = "1000")
         Dim before As Integer = Sent().Length
         ClickButton("Properties", "btnPropertyOK")
         Assert.True(Sends(before, "Bond:= 20"))
@@ -227,6 +231,12 @@ Public Class CommandTests
         ClickMenu("Postprocessing", "Geom Print")
         Assert.True(Sends(before, "printf ""dx: %11.6f  dy: %11.6f  dz: %11.6f\n"", delta_x, delta_y, delta_z"))
         Assert.True(WaitFor(Function() OutputLines().Any(Function(l) l.StartsWith("dx: "))))
+        ' A cancelled file sends no export, whatever type is answered.
+        ClickMenu("Postprocessing", "Export geometry...", "Facet File")
+        Answer("Save As", Nothing, "Cancel")
+        If WaitFor(Function() Window("Type of facet exported") IsNot Nothing, 3) Then Answer("Type of facet exported", "0")
+        Assert.True(Settle())
+        Assert.DoesNotContain(">>> """"", Sent())
     End Sub
 
     <Fact>

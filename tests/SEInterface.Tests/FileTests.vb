@@ -98,7 +98,8 @@ Public Class FileTests
 
     <Fact>
     Public Sub ImportEps_MakesAndLoadsADataFileFromTheLayerPolygon()
-        Dim eps As String = Path.Combine(Folder, "outline.eps")
+        ' The extension is the text after the last dot.
+        Dim eps As String = Path.Combine(Folder, "outline.v2.eps")
         ' The layer's marker line holds 47 characters of header, then the first point.
         File.WriteAllLines(eps, {"%!PS-Adobe-3.0 EPSF-3.0", "(0) ACADLayer".PadRight(47) & "0 0 m", "4 0 l", "4 2 l", "0 2 l", "showpage"})
         ClickMenu("File", "Import .eps File...")

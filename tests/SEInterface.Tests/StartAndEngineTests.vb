@@ -15,6 +15,15 @@ Public Class StartAndEngineTests
         ' The first row is the body's target and actual volume, then the variables.
         Assert.Matches("^\s*1\s+1\s+1\s", StartParameters(0))
         Assert.Contains(StartParameters, Function(r) r.Contains("cube_volume"))
+        ' Closing a window hides it, and it can be shown again.
+        Dim windows As Form() = {Window("frmOutput"), Window("frmTotalEnergy"), Window("frmParameters"), Window("frmCommands")}
+        For Each w As Form In windows
+            Run(Sub() w.Close())
+        Next
+        Assert.True(WaitFor(Function() windows.All(Function(w) Not w.Visible), 5))
+        For Each w As Form In windows
+            Run(Sub() w.Show())
+        Next
     End Sub
 
     <Fact>
@@ -45,6 +54,11 @@ Public Class StartAndEngineTests
         Assert.StartsWith("Total Energy: " & energy.ToString, ListItems("frmTotalEnergy", "total_energy_text")(0))
         ClickMenu("Help", "About Total Energy")
         Assert.Contains("Estimated  Progress%", Acknowledge())
+        ' A line that ends with the label holds no energy; the next ones are still counted.
+        TypeCommand("print ""energy:""")
+        Assert.True(Settle())
+        TypeCommand("g 1")
+        Assert.True(WaitFor(Function() Iterations() = before + 6))
     End Sub
 
     Private Function Iterations() As Integer
