@@ -35,7 +35,7 @@ Public Class CommandTests
         Run(Sub() CType(Window("frmSEInterface").Controls.Find("tsGraphCommands", True)(0), ToolStrip).Items("tsbRotateLeft").PerformClick())
         Assert.True(Sends(before, "s", "q"))
         ClickMenu("View", "ToolBars", "Graphics")
-        Assert.True(WaitFor(Function() Window("tbGraphics") IsNot Nothing AndAlso Run(Function() Window("tbGraphics").Visible)))
+        Assert.True(WaitFor(Function() Showing("tbGraphics")))
         before = Sent().Length
         ClickButton("tbGraphics", "btnZoomIn")
         Assert.True(Sends(before, "s", "q"))
@@ -76,7 +76,7 @@ Public Class CommandTests
     <Fact>
     Public Sub Histogram_ShowsBothHistograms()
         ClickButton("frmSEInterface", "btnHistogram")
-        Assert.True(WaitFor(Function() Window("Histogram") IsNot Nothing AndAlso Run(Function() Window("Histogram").Visible)))
+        Assert.True(WaitFor(Function() Showing("Histogram")))
         Dim rows As String() = ListItems("Histogram", "ListBox1")
         Assert.Equal("histogram(edge where not fixed, length)", rows(0))
         Assert.Contains("histogram(facet where not fixed, area)", rows)
@@ -145,7 +145,7 @@ Public Class CommandTests
     <Fact>
     Public Sub GeneralCommands_BondPerturbationAndInfo()
         ClickButton("frmCommands", "btnBond")
-        Assert.True(WaitFor(Function() Window("Properties") IsNot Nothing AndAlso Run(Function() Window("Properties").Visible)))
+        Assert.True(WaitFor(Function() Showing("Properties")))
         ' Bond = rho g L^2 / sigma
         Run(Sub()
                 Find("Properties", "tbDensity").Text = "1000"

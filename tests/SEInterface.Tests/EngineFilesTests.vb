@@ -174,7 +174,7 @@ Public Class EngineFilesTests
     <Fact>
     Public Sub GeomPrint_ShowsInTheScriptOutputWindow()
         ClickButton("frmCommands", "btngeomprint")
-        Assert.True(WaitFor(Function() Window("Script Output") IsNot Nothing AndAlso Run(Function() Window("Script Output").Visible)))
+        Assert.True(WaitFor(Function() Showing("Script Output")))
         Dim rows As String() = ListItems("Script Output", "ListBox1")
         Assert.StartsWith("dx:", rows(0))
         Assert.StartsWith("lambda:", rows(1))

@@ -76,6 +76,14 @@ Public Module Program
         Return Run(Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Name = name Or f.Text = name))
     End Function
 
+    ''' <summary>
+    ''' Whether the window is open and in view.
+    ''' </summary>
+    Public Function Showing(ByVal name As String) As Boolean
+        Dim shown As Form = Window(name)
+        Return shown IsNot Nothing AndAlso Run(Function() shown.Visible)
+    End Function
+
     Public Function Find(ByVal windowName As String, ByVal controlName As String) As Control
         Return Run(Function() Window(windowName).Controls.Find(controlName, True).First())
     End Function
