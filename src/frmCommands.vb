@@ -7,7 +7,7 @@ Public Class frmCommands
         gComFormOpened = True
     End Sub
 
-    Private Sub gComFormmands_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmCommands_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         'sets the boolean value for frmCommands Open to false (is closed)
         gComFormOpened = False
         ' Cancelling stops the form from being closed and disposed; it is hidden instead, so it can

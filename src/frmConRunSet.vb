@@ -5,10 +5,9 @@
 Public Class frmConRunSet
 
     ''' <summary>
-    ''' The Handles clause binds this to this form's own Shown event, so the method name plays no
-    ''' part. ChangeMode runs only when gCommandMode is False.
+    ''' ChangeMode runs only when gCommandMode is False, as the form appears.
     ''' </summary>
-    Private Sub frmSolveSetting_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub frmConRunSet_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         If gCommandMode = False Then
             Call ChangeMode()
         End If

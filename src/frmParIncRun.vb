@@ -2,7 +2,7 @@ Public Class frmParIncRun
     ''' <summary>
     ''' Prints the current bond number between blank lines when the form appears.
     ''' </summary>
-    Private Sub frmSweepRunSetup_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmParIncRun_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If gCommandMode = False Then ChangeMode()
         SendCommand("printf ""\n""", gSEProcess)
         SendCommand("printf ""\tBond number = %f\n"",bond", gSEProcess)

@@ -49,7 +49,7 @@ Public Class frmProperties
     ''' Bound to Leave, not TextChanged, so a new length only reaches the Bond box once focus leaves
     ''' the field.
     ''' </summary>
-    Private Sub tbLength_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbLength.Leave
+    Private Sub tbLength_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbLength.Leave
         If IsNumeric(tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
         If IsNumeric(tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
         If IsNumeric(tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)
@@ -63,7 +63,7 @@ Public Class frmProperties
     ''' <summary>
     ''' Bound to Leave, so a new gravity only reaches the Bond box once focus leaves the field.
     ''' </summary>
-    Private Sub tbGravity_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbGravity.Leave
+    Private Sub tbGravity_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbGravity.Leave
         If IsNumeric(tbDensity.Text) Then rho = Convert.ToSingle(tbDensity.Text)
         If IsNumeric(tbSurfaceTension.Text) Then sigma = Convert.ToSingle(tbSurfaceTension.Text)
         If IsNumeric(tbLength.Text) Then length = Convert.ToSingle(tbLength.Text)

@@ -1,6 +1,6 @@
 Public Class frmProperty
 
-    Private Sub frmProperties_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmProperty_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         If gCommandMode = False Then
             ChangeMode()

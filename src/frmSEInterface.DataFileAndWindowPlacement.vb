@@ -62,12 +62,12 @@ Partial Public Class frmSEInterface
     End Sub
 
     Private Sub CreateDataFile(ByVal FName As String)
-        Dim DeltaX As Integer
+        Dim EdgeId As Integer
         Dim i As Integer
         Dim j As Integer
         Dim VertNums As String = ""
         Dim VertScale As Double = 2
-        Dim Add As Integer
+        Dim LastBoxVertex As Integer
 
         Dim FaceKeywords As String
 
@@ -85,9 +85,9 @@ Partial Public Class frmSEInterface
         Dim w As IO.StreamWriter
         w = IO.File.CreateText(FName)
 
-        Dim FacesValue() As Integer
-        Dim ReadIt As Boolean
-        Dim FirstBodyFace As Boolean
+        Dim CenterVertex() As Integer
+        Dim ClosesLoop As Boolean
+        Dim VerticalEdges As Boolean
 
 
         w.WriteLine("gravity_constant 0  // start with gravity off")
@@ -156,11 +156,11 @@ Partial Public Class frmSEInterface
 
         'We use the term fixed to keep this vertex along the boundary of the box.
 
-        Add = (Sides * 2) - 1
+        LastBoxVertex = (Sides * 2) - 1
         ' Vertex ids are 1-based. Ids 1..Sides lie at z=0 and ids Sides+1..2*Sides sit above the
         ' same points at z=VertScale, so the two loops must keep the same vertex order.
         j = 0
-        For i = 0 To Add
+        For i = 0 To LastBoxVertex
             If i <= Sides - 1 Then
                 'This is a vertex on the box.
                 w.WriteLine((i + 1).ToString & " " & VerticesX(i).ToString & " " & VerticesY(i).ToString & " 0.0" & " fixed")
@@ -173,15 +173,15 @@ Partial Public Class frmSEInterface
         Next i
 
         'i is the last point.  Add these points.
-        ReDim FacesValue(6)
-        ' After the For loop, i is Add+1 = 2*Sides, so the next free vertex id is i+1. FacesValue
-        ' keeps the six centre vertex ids; its index 6 is never set.
-        FacesValue(0) = i + 1
-        FacesValue(1) = i + 2
-        FacesValue(2) = i + 3
-        FacesValue(3) = i + 4
-        FacesValue(4) = i + 5
-        FacesValue(5) = i + 6
+        ReDim CenterVertex(6)
+        ' After the For loop, i is LastBoxVertex+1 = 2*Sides, so the next free vertex id is i+1.
+        ' CenterVertex keeps the six centre vertex ids; its index 6 is never set.
+        CenterVertex(0) = i + 1
+        CenterVertex(1) = i + 2
+        CenterVertex(2) = i + 3
+        CenterVertex(3) = i + 4
+        CenterVertex(4) = i + 5
+        CenterVertex(5) = i + 6
 
         'Now Add the Center Points
         'We have total points = 2*Sides
@@ -213,66 +213,66 @@ Partial Public Class frmSEInterface
 
 
         'Setup .fe file, with ranges
-        DeltaX = 1
+        EdgeId = 1
         EdgeEnd = 2
         EdgeStart = 1
-        FirstBodyFace = False
-        ReadIt = False
+        VerticalEdges = False
+        ClosesLoop = False
         ' Edge ids 1..Sides loop the bottom vertices, Sides+1..2*Sides loop the top vertices, and
         ' 2*Sides+1..3*Sides join each bottom vertex k to top vertex Sides+k. For Sides=4: 1-2,
         ' 2-3, 3-4, 4-1, then 5-6, 6-7, 7-8, 8-5, then 1-5, 2-6, 3-7, 4-8.
-        For DeltaX = 1 To Sides * 3
+        For EdgeId = 1 To Sides * 3
 
-            ' ReadIt marks the last edge of a loop, which closes back to EdgeStart, the first
+            ' ClosesLoop marks the last edge of a loop, which closes back to EdgeStart, the first
             ' vertex of that loop.
-            If (ReadIt = True) And (FirstBodyFace = False) Then
-                w.WriteLine(DeltaX.ToString & " " & DeltaX.ToString & " " & EdgeStart.ToString & " no_refine bare fixed color red")
-                EdgeStart = DeltaX + 1
-                ReadIt = False
-            ElseIf (ReadIt = False) And (FirstBodyFace = False) Then
-                w.WriteLine(DeltaX.ToString & " " & DeltaX.ToString & " " & EdgeEnd.ToString & " no_refine bare fixed color red")
+            If (ClosesLoop = True) And (VerticalEdges = False) Then
+                w.WriteLine(EdgeId.ToString & " " & EdgeId.ToString & " " & EdgeStart.ToString & " no_refine bare fixed color red")
+                EdgeStart = EdgeId + 1
+                ClosesLoop = False
+            ElseIf (ClosesLoop = False) And (VerticalEdges = False) Then
+                w.WriteLine(EdgeId.ToString & " " & EdgeId.ToString & " " & EdgeEnd.ToString & " no_refine bare fixed color red")
             Else
-                w.WriteLine(DeltaX.ToString & " " & EdgeStart.ToString & " " & EdgeEnd.ToString & " no_refine bare fixed color red")
+                w.WriteLine(EdgeId.ToString & " " & EdgeStart.ToString & " " & EdgeEnd.ToString & " no_refine bare fixed color red")
                 EdgeStart += 1
                 EdgeEnd += 1
             End If
-            If EdgeEnd Mod Sides = 0 And FirstBodyFace = False Then
-                ReadIt = True
+            If EdgeEnd Mod Sides = 0 And VerticalEdges = False Then
+                ClosesLoop = True
             End If
             ' After edge 2*Sides both loops are written, so the vertical edges start from vertex 1
             ' and vertex 1+Sides.
-            If (DeltaX \ Sides) = 2 And FirstBodyFace = False Then
-                FirstBodyFace = True
+            If (EdgeId \ Sides) = 2 And VerticalEdges = False Then
+                VerticalEdges = True
                 EdgeStart = 1
                 EdgeEnd = EdgeStart + Sides
             End If
-            If FirstBodyFace = False Then
-                EdgeEnd = DeltaX + 2
+            If VerticalEdges = False Then
+                EdgeEnd = EdgeId + 2
             End If
-        Next DeltaX
+        Next EdgeId
 
         w.WriteLine("//")
 
         'Create Cetner connecting Edges
-        w.WriteLine(DeltaX.ToString & "  " & FacesValue(0).ToString & " " & FacesValue(1).ToString & " constraint 1 2")
-        ' Once the For loop ends, DeltaX is 3*Sides+1, so these edge ids follow directly after the
+        w.WriteLine(EdgeId.ToString & "  " & CenterVertex(0).ToString & " " & CenterVertex(1).ToString & " constraint 1 2")
+        ' Once the For loop ends, EdgeId is 3*Sides+1, so these edge ids follow directly after the
         ' box edges.
-        w.WriteLine((DeltaX + 1).ToString & "  " & FacesValue(0).ToString & " " & FacesValue(2).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 2).ToString & "  " & FacesValue(0).ToString & " " & FacesValue(3).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 3).ToString & "  " & FacesValue(0).ToString & " " & FacesValue(4).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 4).ToString & "  " & FacesValue(1).ToString & " " & FacesValue(2).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 5).ToString & "  " & FacesValue(2).ToString & " " & FacesValue(3).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 6).ToString & "  " & FacesValue(3).ToString & " " & FacesValue(4).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 7).ToString & "  " & FacesValue(4).ToString & " " & FacesValue(1).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 1).ToString & "  " & CenterVertex(0).ToString & " " & CenterVertex(2).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 2).ToString & "  " & CenterVertex(0).ToString & " " & CenterVertex(3).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 3).ToString & "  " & CenterVertex(0).ToString & " " & CenterVertex(4).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 4).ToString & "  " & CenterVertex(1).ToString & " " & CenterVertex(2).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 5).ToString & "  " & CenterVertex(2).ToString & " " & CenterVertex(3).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 6).ToString & "  " & CenterVertex(3).ToString & " " & CenterVertex(4).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 7).ToString & "  " & CenterVertex(4).ToString & " " & CenterVertex(1).ToString & " constraint 1 2")
 
-        w.WriteLine((DeltaX + 8).ToString & "  " & FacesValue(1).ToString & " " & FacesValue(5).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 9).ToString & "  " & FacesValue(2).ToString & " " & FacesValue(5).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 10).ToString & "  " & FacesValue(3).ToString & " " & FacesValue(5).ToString & " constraint 1 2")
-        w.WriteLine((DeltaX + 11).ToString & "  " & FacesValue(4).ToString & " " & FacesValue(5).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 8).ToString & "  " & CenterVertex(1).ToString & " " & CenterVertex(5).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 9).ToString & "  " & CenterVertex(2).ToString & " " & CenterVertex(5).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 10).ToString & "  " & CenterVertex(3).ToString & " " & CenterVertex(5).ToString & " constraint 1 2")
+        w.WriteLine((EdgeId + 11).ToString & "  " & CenterVertex(4).ToString & " " & CenterVertex(5).ToString & " constraint 1 2")
 
         'Create Center Square Body
-        w.WriteLine((DeltaX + 12).ToString & " " & (i + 7).ToString & "  " & (i + 8).ToString & " no_refine bare fixed color red")
-        w.WriteLine((DeltaX + 13).ToString & " " & (i + 7).ToString & "  " & (i + 9).ToString & " no_refine bare fixed color red")
+        w.WriteLine((EdgeId + 12).ToString & " " & (i + 7).ToString & "  " & (i + 8).ToString & " no_refine bare fixed color red")
+        w.WriteLine((EdgeId + 13).ToString & " " & (i + 7).ToString & "  " & (i + 9).ToString & " no_refine bare fixed color red")
 
         w.WriteLine(vbCrLf)
 
@@ -282,16 +282,16 @@ Partial Public Class frmSEInterface
 
         ' Faces 1-4 are the lower triangles: bottom to ring k, ring k to ring k+1, then back along
         ' the reversed edge from bottom to ring k+1.
-        w.WriteLine("1   " & DeltaX.ToString & "  " & (DeltaX + 4).ToString & "  -" & (DeltaX + 1).ToString & FaceKeywords)
-        w.WriteLine("2   " & (DeltaX + 1).ToString & "  " & (DeltaX + 5).ToString & "  -" & (DeltaX + 2).ToString & FaceKeywords)
-        w.WriteLine("3   " & (DeltaX + 2).ToString & "  " & (DeltaX + 6).ToString & "  -" & (DeltaX + 3).ToString & FaceKeywords)
-        w.WriteLine("4   " & (DeltaX + 3).ToString & "  " & (DeltaX + 7).ToString & "  -" & DeltaX.ToString & FaceKeywords)
+        w.WriteLine("1   " & EdgeId.ToString & "  " & (EdgeId + 4).ToString & "  -" & (EdgeId + 1).ToString & FaceKeywords)
+        w.WriteLine("2   " & (EdgeId + 1).ToString & "  " & (EdgeId + 5).ToString & "  -" & (EdgeId + 2).ToString & FaceKeywords)
+        w.WriteLine("3   " & (EdgeId + 2).ToString & "  " & (EdgeId + 6).ToString & "  -" & (EdgeId + 3).ToString & FaceKeywords)
+        w.WriteLine("4   " & (EdgeId + 3).ToString & "  " & (EdgeId + 7).ToString & "  -" & EdgeId.ToString & FaceKeywords)
 
         ' Faces 5-8 are the upper triangles, closed through the top point with two reversed edges.
-        w.WriteLine("5   " & (DeltaX + 8).ToString & "  -" & (DeltaX + 9).ToString & "  -" & (DeltaX + 4).ToString & FaceKeywords)
-        w.WriteLine("6   " & (DeltaX + 9).ToString & "  -" & (DeltaX + 10).ToString & "  -" & (DeltaX + 5).ToString & FaceKeywords)
-        w.WriteLine("7   " & (DeltaX + 10).ToString & "  -" & (DeltaX + 11).ToString & "  -" & (DeltaX + 6).ToString & FaceKeywords)
-        w.WriteLine("8   " & (DeltaX + 11).ToString & "  -" & (DeltaX + 8).ToString & "  -" & (DeltaX + 7).ToString & FaceKeywords)
+        w.WriteLine("5   " & (EdgeId + 8).ToString & "  -" & (EdgeId + 9).ToString & "  -" & (EdgeId + 4).ToString & FaceKeywords)
+        w.WriteLine("6   " & (EdgeId + 9).ToString & "  -" & (EdgeId + 10).ToString & "  -" & (EdgeId + 5).ToString & FaceKeywords)
+        w.WriteLine("7   " & (EdgeId + 10).ToString & "  -" & (EdgeId + 11).ToString & "  -" & (EdgeId + 6).ToString & FaceKeywords)
+        w.WriteLine("8   " & (EdgeId + 11).ToString & "  -" & (EdgeId + 8).ToString & "  -" & (EdgeId + 7).ToString & FaceKeywords)
 
         w.WriteLine(vbCrLf)
 

@@ -11,7 +11,7 @@ Partial Public Class frmSEInterface
 
     End Sub
 
-    Private Sub SEInteface_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSEInterface_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             bwdpath = Environment.CurrentDirectory
             fbdDir.SelectedPath = bwdpath
@@ -31,7 +31,7 @@ Partial Public Class frmSEInterface
     ''' <summary>
     ''' This second Load handler stretches the form to the full primary-screen width.
     ''' </summary>
-    Private Sub frmSEInterface_load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSEInterface_LoadFullWidth(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim ScreenW As Integer = Screen.PrimaryScreen.Bounds.Width
         Dim Screenh As Integer = Screen.PrimaryScreen.Bounds.Height

@@ -317,13 +317,13 @@ getnext:
         mnuWOFUSC.Checked = Not mnuWOFUSC.Checked
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTxtOut.Click
+    Private Sub mnuTxtOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTxtOut.Click
         ' This only changes visibility. Output is still appended while the box is hidden.
         mnuTxtOut.Checked = Not mnuTxtOut.Checked
         gOutForm.txtOutput.Visible = mnuTxtOut.Checked
     End Sub
 
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuX.Click
+    Private Sub mnuX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuX.Click
         Dim ostring As String = ""
         ostring = InputBox("Enter a number: 0 to disable, 1-500 for fastest to slowest interrupt response", "Change Interrupt Delay", gX, 250, 250)
         If Not ostring.Trim() = "" Then

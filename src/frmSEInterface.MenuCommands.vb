@@ -778,10 +778,10 @@ Partial Public Class frmSEInterface
     End Sub
 
     Private Sub mnuPerturb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPerturb.Click
-        Dim strXpert, strycert, strZpert As String
+        Dim strXpert, strYpert, strZpert As String
 
         strXpert = ""
-        strycert = ""
+        strYpert = ""
         strZpert = ""
 
         If gCommandMode = False Then
@@ -809,15 +809,15 @@ Partial Public Class frmSEInterface
 
         End If
 
-        strycert = InputBox("Magnitude = ?", "Magnitude of perturbation about y", "0")
+        strYpert = InputBox("Magnitude = ?", "Magnitude of perturbation about y", "0")
 
-        If Not (strycert.Trim = "") Then
+        If Not (strYpert.Trim = "") Then
 
-            If Not (IsNumeric(strycert)) Then
+            If Not (IsNumeric(strYpert)) Then
                 ShowMessage("Please enter a real number!")
                 Exit Sub
             End If
-            SendCommand("set vertex where not fixed y y+(" + strycert + ")*y", gSEProcess)
+            SendCommand("set vertex where not fixed y y+(" + strYpert + ")*y", gSEProcess)
         Else
             Exit Sub
 

@@ -792,7 +792,7 @@ Partial Public Class frmSEInterface
 
     Private Sub ReadPSFile(ByVal FN As String)
         Dim sPoints As String = ""
-        Dim lines As Integer = 3
+        Dim TokensPerVertex As Integer = 3
         Dim psFile As StreamReader = File.OpenText(FN)
         Dim tmpline As String
         Do While psFile.Peek <> -1
@@ -828,7 +828,7 @@ Partial Public Class frmSEInterface
         Dim segments() As String = sPoints.Split
         ' Each vertex takes three whitespace tokens: x, y and an m or l operator. Integer division
         ' by 3 therefore gives the vertex count; "0 0 m 1 0 l 1 1 l" has 9 tokens and gives 3.
-        Sides = segments.Length \ lines
+        Sides = segments.Length \ TokensPerVertex
 
         ' A layer that starts with "gs" holds one fewer vertex than its token count gives.
         If FixedDraw Then

@@ -7,7 +7,7 @@ Public Class frmTotalEnergy
         Dim newHeight As Integer = Screen.PrimaryScreen.WorkingArea.Height
     End Sub
 
-    Private Sub gTotalEnergy_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmTotalEnergy_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         gTotalEnergyOpened = False
         ' The close is cancelled and the form hidden, so the same instance is kept to be shown
         ' again.

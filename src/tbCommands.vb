@@ -20,7 +20,7 @@ Public Class tbCommands
 
     End Sub
 
-    Private Sub gComTB_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub tbCommands_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         ' Closing is always cancelled and the form hidden, so the form instance and its button
         ' state stay alive.
@@ -69,14 +69,14 @@ Public Class tbCommands
     End Sub
 
 
-    Private Sub btnShowVolInfo_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowVolInfo.Click
+    Private Sub btnShowVolInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowVolInfo.Click
         If gCommandMode = False Then
             ChangeMode()
         End If
         SendCommand("v", gSEProcess)
     End Sub
 
-    Private Sub btnPrintInfo_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintInfo.Click
+    Private Sub btnPrintInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintInfo.Click
         Dim Irand As Integer = 0
 
         If gCommandMode = False Then
