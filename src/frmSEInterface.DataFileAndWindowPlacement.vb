@@ -339,11 +339,9 @@ Partial Public Class frmSEInterface
 
 #Region "Window Placement Functions"
     Private Sub ResizeSEGraphWin(ByVal WinState As Integer)
-        Dim WR1 As Long
         Dim hWnd As Long
         Dim PW As WINDOWPLACEMENT
         Dim TXT As String = ""
-        WR1 = 2
 
         '1. Get window handle.
         hWnd = FindWindow(vbNullString, "Surface Evolver - cube")
@@ -352,7 +350,7 @@ Partial Public Class frmSEInterface
         '2_2 Set necessary structure values (WINDOWPLACEMENT)
         PW.length = Len(PW)
         ' SetWindowPlacement needs length set to the structure size. WinState is not used.
-        PW.showCmd = WR1
+        PW.showCmd = SW_SHOWMINIMIZED
 
         SetWindowPlacement(hWnd, PW)
     End Sub
@@ -368,7 +366,7 @@ Partial Public Class frmSEInterface
         'check to see if it's visible
         If IsWindowVisible(app_hwnd) = 0& Then Exit Function
         'check to see if it's a child window
-        If GetWindow(app_hwnd, 4) <> 0& Then Exit Function
+        If GetWindow(app_hwnd, GW_OWNER) <> 0& Then Exit Function
         'If we've made it all the way here, consider it a top
         'level window
         IsTopLevelWindow = True

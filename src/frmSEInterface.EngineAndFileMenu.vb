@@ -167,7 +167,7 @@ Partial Public Class frmSEInterface
             ' This scans the 501 undo slots 0..500 for the newest dump. GetLastWriteTime returns a
             ' 1601 date for a missing file, so Exists is also tested. With <=, equal times go to
             ' the higher slot.
-            While gdmpInd <= 500
+            While gdmpInd <= maxdump
                 dmpfile = bwdpath & "communication\history\" & gTempUndoFile & gdmpInd.ToString & ".dmp"
                 FileUpdate = IO.File.GetLastWriteTime(dmpfile)
 
@@ -179,14 +179,14 @@ Partial Public Class frmSEInterface
                 gdmpInd = gdmpInd + 1
             End While
             ' The slots form a ring. If the newest dump is slot 500, the next slot 501 wraps to 0.
-            If gDmpFileIndUD > 500 Then gDmpFileIndUD = 0
+            If gDmpFileIndUD > maxdump Then gDmpFileIndUD = 0
 
             gDmpFileIndStart = gDmpFileIndUD
             ' gDmpFileInd is the slot just before the next one. With newest slot 7, UD is 8 and
             ' Ind is 7; with UD 0, Ind wraps to 500.
             gDmpFileInd = gDmpFileIndUD - 1
 
-            If gDmpFileInd < 0 Then gDmpFileInd = 500
+            If gDmpFileInd < 0 Then gDmpFileInd = maxdump
 
             '*****************************
             gFileMode = True
@@ -209,7 +209,7 @@ Partial Public Class frmSEInterface
                 ProcessCommand(fwdpath & "fe/cube.fe")
             Else
                 gdmpInd = gDmpFileIndUD - 1
-                If gdmpInd < 0 Then gdmpInd = 500
+                If gdmpInd < 0 Then gdmpInd = maxdump
                 SendCommand(" ", gSEProcess)
                 SendCommand("quietload on", gSEProcess)
                 ' fwdpath already uses forward slashes, so only the literal history folder needs
@@ -318,7 +318,7 @@ Partial Public Class frmSEInterface
                 MkDir(bwdpath & "communication\history\")
             End If
 
-            While gdmpInd <= 500
+            While gdmpInd <= maxdump
                 dmpfile = bwdpath & "communication\history\" & gTempUndoFile & gdmpInd.ToString & ".dmp"
                 FileUpdate = IO.File.GetLastWriteTime(dmpfile)
 
@@ -329,12 +329,12 @@ Partial Public Class frmSEInterface
 
                 gdmpInd = gdmpInd + 1
             End While
-            If gDmpFileIndUD > 500 Then gDmpFileIndUD = 0
+            If gDmpFileIndUD > maxdump Then gDmpFileIndUD = 0
 
             gDmpFileIndStart = gDmpFileIndUD
             gDmpFileInd = gDmpFileIndUD - 1
 
-            If gDmpFileInd < 0 Then gDmpFileInd = 500
+            If gDmpFileInd < 0 Then gDmpFileInd = maxdump
 
             '*****************************
             gFileMode = True
@@ -351,7 +351,7 @@ Partial Public Class frmSEInterface
             StartgSEProcess(ExeName)
             If Not LastUpdate = gFileLastUpdate Then
                 gdmpInd = gDmpFileIndUD - 1
-                If gdmpInd < 0 Then gdmpInd = 500
+                If gdmpInd < 0 Then gdmpInd = maxdump
             End If
             SendCommand(" ", gSEProcess)
             SendCommand("s", gSEProcess)

@@ -137,13 +137,13 @@ Partial Public Class frmSEInterface
         Dim tempdmpfile As String
         ' The history uses slots 0 to 500 as a ring, so stepping back from 0 wraps to 500.
         If gDmpFileInd < 0 Then
-            gDmpFileInd = 500
+            gDmpFileInd = maxdump
         End If
         ' Reaching gDmpFileIndUD means there is nothing further to undo. The index is stepped
         ' forward again, leaving it unchanged.
         If gDmpFileInd = gDmpFileIndUD Then
             gDmpFileInd = gDmpFileInd + 1
-            If gDmpFileInd > 500 Then
+            If gDmpFileInd > maxdump Then
                 gDmpFileInd = 0
             End If
         Else
@@ -165,7 +165,7 @@ Partial Public Class frmSEInterface
                 ' With no saved state in this slot, the step back is reversed and the index stays
                 ' where it was.
                 gDmpFileInd = gDmpFileInd + 1
-                If gDmpFileInd > 500 Then
+                If gDmpFileInd > maxdump Then
                     gDmpFileInd = 0
                 End If
             End If
@@ -176,7 +176,7 @@ Partial Public Class frmSEInterface
         gDmpFileInd = gDmpFileInd + 1
         Dim tempdmpfile As String
         ' Stepping forward from 500 wraps to 0, matching the ring used by undo.
-        If gDmpFileInd > 500 Then
+        If gDmpFileInd > maxdump Then
             gDmpFileInd = 0
         End If
         ' Reaching gDmpFileIndUD means there is nothing to redo. The index is stepped back,
@@ -184,7 +184,7 @@ Partial Public Class frmSEInterface
         If gDmpFileInd = gDmpFileIndUD Then
             gDmpFileInd = gDmpFileInd - 1
             If gDmpFileInd < 0 Then
-                gDmpFileInd = 500
+                gDmpFileInd = maxdump
             End If
         Else
             tempdmpfile = bwdpath & "communication\history\" & gTempUndoFile & gDmpFileInd.ToString & ".dmp"
@@ -203,7 +203,7 @@ Partial Public Class frmSEInterface
                 ' As in undo, the step is reversed and the index stays where it was.
                 gDmpFileInd = gDmpFileInd - 1
                 If gDmpFileInd < 0 Then
-                    gDmpFileInd = 500
+                    gDmpFileInd = maxdump
                 End If
             End If
         End If
