@@ -25,12 +25,7 @@ Public Class frmCommands
     End Sub
 
     Private Sub btnChangeGravity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravityDir.Click
-        Dim lgPhi As String
-        Dim cmdTxt As String
         Dim cmd As String = ""
-        cmdTxt = ""
-        lgPhi = ""
-        cmd = ""
 
         ' Commands are sent only after switching to command mode; ChangeMode is called just when
         ' gCommandMode is False.
@@ -55,8 +50,7 @@ Public Class frmCommands
                 frmGDirection.Hide()
                 Exit Sub
             End If
-            cmdTxt = "phi :=" & cmd
-            ProcessCommand(cmdTxt)
+            ProcessCommand("phi :=" & cmd)
         Else
             frmGDirection.Hide()
             Exit Sub
@@ -67,20 +61,7 @@ Public Class frmCommands
     End Sub
 
     Private Sub btnAspectRatio_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnAspectRatio.MouseClick
-        Dim lgLambda As String
-        Dim cmdTxt As String
         Dim cmd As String = ""
-        Dim lgLamOld As String
-        Dim lgLamNew As String
-        Dim lgaspRate As String
-        lgLambda = ""
-        cmdTxt = ""
-        cmd = ""
-        lgLamOld = ""
-        lgLamNew = ""
-        lgaspRate = ""
-        Dim lgNumberofButtons As Integer
-        lgNumberofButtons = 3
 
         'setting the command mode
 
@@ -95,20 +76,19 @@ Public Class frmCommands
         SendCommand("printf ""\n""", gSEProcess)
 
         'send the Aspect rate command to be modified
-        cmd = (InputBox("lambda=?", "Tank Aspect Ratio"))
+        cmd = InputBox("lambda=?", "Tank Aspect Ratio")
         If cmd.Trim() <> "" Then
             If IsNumeric(cmd) = False Then
                 ShowMessage("Please enter a real number!")
                 Exit Sub
             End If
-            cmdTxt = "lambda := " & cmd
             SendCommand("cons_rel", gSEProcess)
             ' lam_old must be captured before lambda is reassigned, otherwise the old aspect ratio
             ' is lost before ar_pre_op and ar_op can use it.
             SendCommand("lam_old:=lambda", gSEProcess)
             SendCommand("lam_new := " & cmd, gSEProcess)
             SendCommand("ar_pre_op", gSEProcess)
-            SendCommand(cmdTxt, gSEProcess)
+            SendCommand("lambda := " & cmd, gSEProcess)
             cmd = InputBox("Your options: v(keep the volume); r(keep the fill ratio)", "How do you want to change the volume?", "v")
             ' Any answer other than exactly "v", including Cancel, takes the keep-fill-ratio
             ' branch.
@@ -135,14 +115,7 @@ Public Class frmCommands
     End Sub
 
     Private Sub btnFillRatio_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnFillRatio.MouseClick
-        Dim lgEta As String
-        Dim cmdTxt As String
-        Dim cmd As String = ""
-        Dim lgNumberOfArguments As Integer
-        lgEta = ""
-        cmdTxt = ""
-        cmd = ""
-        lgNumberOfArguments = 3
+        Dim lgEta As String = ""
 
         'setting the command mode
         If gCommandMode = False Then
@@ -161,10 +134,9 @@ Public Class frmCommands
                 ShowMessage("Please enter a real number!")
                 Exit Sub
             End If
-            cmdTxt = "eta :=" & lgEta
             ' eta has to be assigned before the next line, because the new target is computed from
             ' it; e.g. eta = 0.25 and lambda = 2 give 0.75*10.47 ≈ 7.85.
-            SendCommand(cmdTxt, gSEProcess)
+            SendCommand("eta :=" & lgEta, gSEProcess)
             ProcessCommand("set body[1].target (1-eta)*(pi*(4/3+lambda))")
             ProcessCommand("cons_adj_idx:=0; go_vug; cons_adj_idx :=1")
         Else
@@ -176,8 +148,6 @@ Public Class frmCommands
     Private Sub btnResolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResolution.Click
         Dim cmdTxt As String = ""
         Dim cmd As String = ""
-        Dim lad As String = ""
-        Dim cmd2 As String = ""
 
         'setting the commandmode
         If gCommandMode = False Then
@@ -232,8 +202,6 @@ Public Class frmCommands
     Private Sub btnSetError_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetError.Click
         Dim cmdTxt As String = ""
         Dim cmd As String = ""
-        Dim lad As String = ""
-        Dim cmd2 As String = ""
 
         'setting command mode
         If gCommandMode = False Then
@@ -256,8 +224,7 @@ Public Class frmCommands
                 End If
                 ' The user value is kept in error_ori and copied into error, and error_idx 0
                 ' records that the error was set by hand.
-                cmdTxt = "error_ori :=" & cmd
-                SendCommand(cmdTxt, gSEProcess)
+                SendCommand("error_ori :=" & cmd, gSEProcess)
                 SendCommand("error := error_ori", gSEProcess)
                 SendCommand("error_idx := 0", gSEProcess)
                 SendCommand("print error", gSEProcess)
@@ -278,8 +245,6 @@ Public Class frmCommands
     Private Sub btnWallRefine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWallRefine.Click
         Dim cmdTxt As String = ""
         Dim cmd As String = ""
-        Dim lad As String = ""
-        Dim cmd2 As String = ""
 
         'setting commands mode
         If gCommandMode = False Then

@@ -6,9 +6,6 @@ Public Class frmOutput
 #Region "Variables Declaration"
     Private Sub frmOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim c As Integer
-        Dim waScreenX As Integer
-        Dim waScreenY As Integer
-        Dim txtRect As Rectangle
 
         Try
 
@@ -40,11 +37,6 @@ Public Class frmOutput
         Catch exc As Exception
             MessageBox.Show(exc.ToString)
         End Try
-
-        txtRect = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea
-        waScreenX = txtRect.Width
-        txtRect = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea
-        waScreenY = txtRect.Height
 
     End Sub
 
@@ -183,7 +175,6 @@ Public Class frmOutput
 
     Private Sub btnPrintInfo_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim dim_mo_value As Integer = 0
         If Not gCommandMode Then
             ChangeMode()
         End If
@@ -192,10 +183,6 @@ Public Class frmOutput
     End Sub
 
     Private Sub btnRefine_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim strValue As String = ""
-        Dim lrDim As String = ""
-        Dim response As String = ""
-
         If Not gCommandMode Then
             ChangeMode()
         End If
@@ -317,8 +304,6 @@ Public Class frmOutput
     End Sub
 
     Private Sub btnHistogram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim respStr As String = ""
-
         ' Ignored while an earlier histogram request is still pending. btnForceStop_Click clears
         ' the flag.
         If hiRequestFlag = True Then
@@ -373,7 +358,6 @@ Public Class frmOutput
     End Sub
 
     Private Sub btnGoGo_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim dim_go_vug As Integer = 0
         Dim strValue As String = ""
 
         If Not gCommandMode Then
@@ -454,9 +438,8 @@ Public Class frmOutput
         gfrmHistogram.Hide()
         gfrmParameters.Hide()
 
-        Dim charbuff As Char = "0"c
         ' The character is flushed at once so the reader gets it without waiting for more output.
-        FITBRsw.Write(charbuff)
+        FITBRsw.Write("0"c)
         FITBRsw.Flush()
 
         If Not gCommandMode Then
@@ -485,12 +468,9 @@ Public Class frmOutput
 
     End Sub
     Private Sub Interrupt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim charbuff As Char
-
-        charbuff = "0"c
         ' Same write and flush as in btnForceStop_Click, but no flags are reset and no commands
         ' are sent.
-        FITBRsw.Write(charbuff)
+        FITBRsw.Write("0"c)
         FITBRsw.Flush()
 
     End Sub

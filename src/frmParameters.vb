@@ -78,18 +78,13 @@ Public Class frmParameters
     End Sub
 
     Private Sub btnParUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnParUpdate.Click
-        Dim lline As String
-
         ' A_Flag is set before sending, so repeat clicks send nothing while it stays True.
         If Not A_Flag Then
             A_Flag = True
             If gCommandMode = False Then ChangeMode()
-            lline = "v"
-            SendCommand(lline, gSEProcess)
-            lline = "A"
-            SendCommand(lline, gSEProcess)
-            lline = ""
-            SendCommand(lline, gSEProcess)
+            SendCommand("v", gSEProcess)
+            SendCommand("A", gSEProcess)
+            SendCommand("", gSEProcess)
             gfrmParametersOpened = True
             gfrmParameters.Show()
         End If

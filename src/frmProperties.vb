@@ -1,9 +1,6 @@
 Public Class frmProperties
 
     Private Sub frmProperties_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        Dim cmd As String = ""
-        Dim param As String = ""
-
         ' The process must be in command mode before the printf commands are sent.
         If Not gCommandMode Then Call ChangeMode()
 
@@ -85,12 +82,9 @@ Public Class frmProperties
     End Sub
 
     Private Sub btnPropertyOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPropertyOK.Click
-        Dim bond As String = ""
-
-        bond = tbBond.Text
         ' Whatever tbBond holds is sent as typed, so a Bond entered directly overrides the
         ' computed one.
-        SendCommand("Bond:= " & bond, gSEProcess)                   ' send bond number to Surface Evolver
+        SendCommand("Bond:= " & tbBond.Text, gSEProcess)                   ' send bond number to Surface Evolver
         SendCommand("print Bond", gSEProcess)
         ' Hidden rather than closed, so the same instance and its field values are kept.
         Me.Visible = False
@@ -166,7 +160,6 @@ Public Class frmProperties
         sigmaTable(20) = 0.022818
         sigmaTable(21) = 0.02028
 
-        item = 0
         item = lstProperty.SelectedIndex
         tbDensity.Text = rhoTable(item).ToString
         tbSurfaceTension.Text = sigmaTable(item).ToString

@@ -65,7 +65,6 @@ Partial Public Class frmSEInterface
         Dim EdgeId As Integer
         Dim i As Integer
         Dim j As Integer
-        Dim VertNums As String = ""
         Dim VertScale As Double = 2
         Dim LastBoxVertex As Integer
 
@@ -341,7 +340,6 @@ Partial Public Class frmSEInterface
     Private Sub ResizeSEGraphWin(ByVal WinState As Integer)
         Dim hWnd As Long
         Dim PW As WINDOWPLACEMENT
-        Dim TXT As String = ""
 
         '1. Get window handle.
         hWnd = FindWindow(vbNullString, "Surface Evolver - cube")

@@ -34,7 +34,6 @@ Partial Public Class frmSEInterface
     Private Sub frmSEInterface_LoadFullWidth(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim ScreenW As Integer = Screen.PrimaryScreen.Bounds.Width
-        Dim Screenh As Integer = Screen.PrimaryScreen.Bounds.Height
 
         MyBase.AutoSize = False
 
@@ -101,7 +100,6 @@ Partial Public Class frmSEInterface
         Dim LastUpdate As DateTime
         Dim FileUpdate As DateTime
         Dim dmpfile As String = ""
-        Dim timelapse As String = ""
         Dim gdmpInd As Integer = 0
 
         ' A dump counts as a saved state only if it was written on or after this baseline.
@@ -225,7 +223,7 @@ Partial Public Class frmSEInterface
                     sr.Close()
                 Finally
                     If Not (sr Is Nothing) Then
-                        CType(sr, IDisposable).Dispose()
+                        sr.Dispose()
                     End If
                 End Try
             Else
@@ -269,7 +267,6 @@ Partial Public Class frmSEInterface
         Dim LastUpdate As DateTime
         Dim FileUpdate As DateTime
         Dim dmpfile As String = ""
-        Dim timelapse As String = ""
         Dim gdmpInd As Integer = 0
 
         LastUpdate = #1/1/2000#
@@ -424,7 +421,6 @@ Partial Public Class frmSEInterface
     Private Sub ReadOneChar()
         Dim ChAsInt As Integer
         sr = gSEProcess.StandardOutput
-        Dim tmpstr As String = ""
         ChAsInt = sr.Read()
         While ChAsInt <> -1
             sb.Append(ChrW(ChAsInt))
@@ -547,7 +543,7 @@ Partial Public Class frmSEInterface
                 sw.Close()
             Finally
                 If Not (sw Is Nothing) Then
-                    CType(sw, IDisposable).Dispose()
+                    sw.Dispose()
                 End If
             End Try
             fbdDir.SelectedPath = DirName
@@ -623,8 +619,6 @@ Partial Public Class frmSEInterface
     ''' stays Nothing.
     ''' </summary>
     Private Sub ReadFEFile(ByVal FN As String)
-        Dim ret As String = ""
-        Dim spaceNum As Integer = 3
         Dim index As Integer
         Dim ParStr, valstr As String
         Dim j As Integer

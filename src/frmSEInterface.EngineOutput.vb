@@ -49,8 +49,8 @@ readloop:
         ElseIf updateflag Then
             If tmp.Contains("___END___UPDATE") Then
                 gfrmHistogram.ListBox1.Items.Clear()
-                For temp_integer = 0 To CInt(tmpListBox.Count - 1)
-                    gfrmHistogram.ListBox1.Items.Add(tmpListBox(CInt(temp_integer)))
+                For temp_integer = 0 To tmpListBox.Count - 1
+                    gfrmHistogram.ListBox1.Items.Add(tmpListBox(temp_integer))
                 Next temp_integer
                 updateflag = False
                 gfrmHistogram.Show()
@@ -271,7 +271,6 @@ getnext:
         Dim r As StreamReader
 
         Dim opOpenFileDialog As OpenFileDialog
-        Dim dlgr As DialogResult = DialogResult.OK
         opOpenFileDialog = New OpenFileDialog
 
         If Not gCommandMode Then    'If you are not in command line mode
@@ -284,7 +283,7 @@ getnext:
         opOpenFileDialog.InitialDirectory = bwdpath & "communication\in"
         opOpenFileDialog.Title = "Load Evolver Commands"
 
-        If opOpenFileDialog.ShowDialog() = dlgr Then
+        If opOpenFileDialog.ShowDialog() = DialogResult.OK Then
             myStream = opOpenFileDialog.OpenFile()
             If (myStream) IsNot Nothing Then
                 r = New StreamReader(myStream)

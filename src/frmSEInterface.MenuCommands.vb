@@ -322,14 +322,11 @@ Partial Public Class frmSEInterface
     End Sub
 
     Private Sub mnuEigenZero_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEigenZero.Click
-        Dim myStr As String
-        ' ProcessCommand also takes a whole command line, not only the one-letter shortcuts.
-        myStr = "eigenprobe 0"
-
         If gCommandMode = False Then
             ChangeMode()
         End If
-        ProcessCommand(myStr)
+        ' ProcessCommand also takes a whole command line, not only the one-letter shortcuts.
+        ProcessCommand("eigenprobe 0")
 
     End Sub
 
@@ -616,13 +613,10 @@ Partial Public Class frmSEInterface
         ' Refinement of the surface using the original mesh.
         ' To refine, the user has an option to refine based on the length of an edge or on the number of vertices
         Dim strRefIdx As String
-        Dim strVertex, strMaxLength As String
-        Dim strCommand As String
+        Dim strVertex As String
 
         strRefIdx = ""
         strVertex = ""
-        strCommand = ""
-        strMaxLength = ""
 
         If gCommandMode = False Then
             ChangeMode()
@@ -694,11 +688,10 @@ Partial Public Class frmSEInterface
 
         ' Setting the Accuracy of the solution
         Dim strError_Idx As String
-        Dim strError, strCommand As String
+        Dim strError As String
 
         strError_Idx = ""
         strError = ""
-        strCommand = ""
 
         If gCommandMode = False Then
             ChangeMode()
@@ -849,12 +842,10 @@ Partial Public Class frmSEInterface
     Private Sub mnuVertexFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuVertexFile.Click
         Dim strFilePath As String
         Dim strVertex_Idx As String
-        Dim strCommand As String
 
 
         strFilePath = ""
         strVertex_Idx = ""
-        strCommand = ""
 
         If gCommandMode = False Then
             ChangeMode()

@@ -388,8 +388,6 @@ Partial Public Class frmSEInterface
     End Sub
 
     Private Sub btnPrintInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintInfo.Click
-        Dim returntemp As Integer = 0
-
         If gCommandMode = False Then
             ChangeMode()
         End If
@@ -421,10 +419,6 @@ Partial Public Class frmSEInterface
 
     ' Refine the mesh
     Private Sub btnRefine_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnRefine.MouseDown
-        Dim refineTimes As String = ""
-        Dim ch As String = ""
-        Dim gOutstring As String = ""
-
         If gCommandMode = False Then
             ChangeMode()
         End If
@@ -530,7 +524,6 @@ Partial Public Class frmSEInterface
 
     ' Display histogram data.
     Private Sub btnHistogram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistogram.Click
-        Dim ptn As String = ""
         ' While a histogram request is pending, another click does nothing.
         If hiRequestFlag = True Then
         Else
@@ -639,7 +632,6 @@ Partial Public Class frmSEInterface
     ' Right click: multiple time (users set) of geometry evolution action.
     ' GoVug is used for visualizing energy reduction. 
     Private Sub btnGoGo_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGoGo.MouseDown
-        Dim goGoStep As Integer = 0
         Dim goCmd As String = ""
 
         If gCommandMode = False Then
@@ -725,9 +717,8 @@ Partial Public Class frmSEInterface
         gfrmHistogram.Hide()
 
 
-        Dim zero As Char = "0"c
         ' Flush sends the "0" at once instead of leaving it buffered.
-        FITBRsw.Write(zero)
+        FITBRsw.Write("0"c)
         FITBRsw.Flush()
 
         If gCommandMode = False Then
@@ -755,8 +746,7 @@ Partial Public Class frmSEInterface
     End Sub
 
     Private Sub Interrupt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim zero As Char = "0"c
-        FITBRsw.Write(zero)
+        FITBRsw.Write("0"c)
         FITBRsw.Flush()
     End Sub
 
@@ -836,8 +826,6 @@ Partial Public Class frmSEInterface
         End If
         ReDim VerticesX(Sides - 1)
         ReDim VerticesY(Sides - 1)
-        Dim tmpY(Sides - 1) As Double
-        Dim tmpX(Sides - 1) As Double
 
         Dim i As Integer
         Dim j As Integer = 0

@@ -3,8 +3,6 @@ Public Class frmTotalEnergy
 
     Private Sub frmTotalEnergy_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         gTotalEnergyOpened = True
-        Dim myWidth As Integer = Screen.PrimaryScreen.WorkingArea.Width
-        Dim newHeight As Integer = Screen.PrimaryScreen.WorkingArea.Height
     End Sub
 
     Private Sub frmTotalEnergy_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing

@@ -18,10 +18,6 @@ Public Class frmtegraph
         Dim tearray_max_value As Double
         Dim tearray_min_value As Double
 
-        Dim n As Double
-
-        n = tearraysize
-
         tearray_min_value = tearray(0)
         tearray_max_value = tearray(0)
 

@@ -9,11 +9,8 @@ Public Class tbCommands
 
 
         Dim iWidth As Integer
-        Dim iHeight As Integer
 
-        ' iHeight is read but only the width is used below.
         iWidth = Screen.PrimaryScreen.Bounds.Width
-        iHeight = Screen.PrimaryScreen.Bounds.Height 'the screens bounds
 
         ' Sizes the toolbar to the primary screen width less 524 pixels, e.g. 1920 becomes 1396.
         gComTB.Width = iWidth - 524
@@ -77,13 +74,11 @@ Public Class tbCommands
     End Sub
 
     Private Sub btnPrintInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintInfo.Click
-        Dim Irand As Integer = 0
 
         If gCommandMode = False Then
             ChangeMode()
         End If
         SendCommand("i", gSEProcess)
-        ' Irand above is never used.
         SendCommand("print count(vertex where not fixed, id)", gSEProcess)
 
     End Sub
@@ -93,8 +88,6 @@ Public Class tbCommands
     ''' buttons do nothing.
     ''' </summary>
     Private Sub btnRefine_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnRefine.MouseDown
-        Dim refineEdges As String = ""
-        Dim refineThreshold As String = ""
         Dim refineFixedEdges As String = ""
 
 
@@ -317,7 +310,7 @@ Public Class tbCommands
     End Sub
 
     Private Sub btnGoGo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnGoGo.MouseDown
-        Dim howManyStep As String = "", i As Integer = 0
+        Dim howManyStep As String = ""
         If gCommandMode = False Then
             ChangeMode()
         End If
@@ -421,17 +414,14 @@ Public Class tbCommands
     ''' No Handles clause, so this runs only if wired up somewhere else.
     ''' </summary>
     Private Sub Interrupt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim write_char As Char = Chr(48)
-        FITBRsw.Write(write_char)
+        FITBRsw.Write("0"c)
         FITBRsw.Flush()
     End Sub
 
     Private Sub btnForceStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForceStop.Click
-        Dim write_char As Char = Chr(48)
-
         ' The character is written straight to FITBRsw and flushed at once, so it is not held in
         ' the buffer ahead of the commands below.
-        FITBRsw.Write(write_char)
+        FITBRsw.Write("0"c)
         FITBRsw.Flush()
         If gCommandMode = False Then
             ChangeMode()
