@@ -322,11 +322,9 @@ Public Class frmOutput
         SendCommand("histogram(facet where not fixed, area)", gSEProcess)
     End Sub
     Private Sub btnTransformExpr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' TRANSFORM-EXPR
     End Sub
 
     Private Sub btnTransformToggle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        'TRANSFORM-TOGGLE
     End Sub
 
     Private Sub btnGo_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -354,7 +352,6 @@ Public Class frmOutput
         ProcessCommand(cmd)
     End Sub
     Private Sub btnGoTen_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        'GO_TEN_TOLERANCE 'not applicable for binary
     End Sub
 
     Private Sub btnGoGo_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)

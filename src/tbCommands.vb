@@ -74,7 +74,6 @@ Public Class tbCommands
     End Sub
 
     Private Sub btnPrintInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintInfo.Click
-
         If gCommandMode = False Then
             ChangeMode()
         End If
