@@ -18,9 +18,6 @@ Partial Public Class frmSEInterface
         ' Once the solver has exited, its remaining output is no longer drained here.
         If gSEProcess.HasExited Then Exit Sub
 
-        tmp = " "
-        Dim read_count As Integer
-        read_count = 0
         ' The first line is read before the loop, and every branch below reads the next one. The
         ' check at getnext ends the tick when ReadLine returns Nothing at end of stream. In VB, ""
         ' equals Nothing, so an empty line also ends the tick.
@@ -231,11 +228,7 @@ readloop:
             If Not lrBeginCapturingFlag And Not hiBeginCapturingFlag And Not A_Collection_Flag Then
                 gOutForm.txtOutput.AppendText(tmp & vbCrLf)
             End If
-            If read_count > 12 Then
-                tmp = ""
-            Else
-                tmp = FITOUTsr.ReadLine()
-            End If
+            tmp = FITOUTsr.ReadLine()
         End If
 getnext:
         If tmp <> Nothing Then
